@@ -1,0 +1,1039 @@
+using System;
+using System.Collections.Generic;
+using System.Diagnostics;
+using System.Runtime.CompilerServices;
+using System.Windows.Forms;
+using Microsoft.VisualBasic;
+using Microsoft.VisualBasic.CompilerServices;
+using GalneNia;
+namespace GalneNiaDemo;
+
+public partial class GalneNiaDemo : Form
+{
+	internal virtual Label device_LabelPunchTime
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_LabelPunchTime;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_LabelPunchTime = value;
+		}
+	}
+
+	internal virtual CheckBox device_CheckBoxEnablePassback
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_CheckBoxEnablePassback;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_CheckBoxEnablePassback = value;
+		}
+	}
+
+	internal virtual ComboBox device_ComboBoxWdLen
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_ComboBoxWdLen;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_ComboBoxWdLen = value;
+		}
+	}
+
+	internal virtual Label device_LabelWdLen
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_LabelWdLen;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_LabelWdLen = value;
+		}
+	}
+
+	internal virtual Label device_LabelDoorOPenTime
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_LabelDoorOPenTime;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_LabelDoorOPenTime = value;
+		}
+	}
+
+	internal virtual ComboBox device_ComboBoxWeigandIP
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_ComboBoxWeigandIP;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_ComboBoxWeigandIP = value;
+		}
+	}
+
+	internal virtual ComboBox device_ComboBoxWdOp
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_ComboBoxWdOp;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_ComboBoxWdOp = value;
+		}
+	}
+
+	internal virtual ComboBox device_ComboBoxRedLED
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_ComboBoxRedLED;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_ComboBoxRedLED = value;
+		}
+	}
+
+	internal virtual Label device_LabelWeigandIp
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_LabelWeigandIp;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_LabelWeigandIp = value;
+		}
+	}
+
+	internal virtual Label device_LabelWdOp
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_LabelWdOp;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_LabelWdOp = value;
+		}
+	}
+
+	internal virtual Label device_LabelRedLED
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_LabelRedLED;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_LabelRedLED = value;
+		}
+	}
+
+	internal virtual CheckBox device_CheckBoxEnableGPRS
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_CheckBoxEnableGPRS;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_CheckBoxEnableGPRS = value;
+		}
+	}
+
+	internal virtual Label device_LabelShutDown
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_LabelShutDown;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_LabelShutDown = value;
+		}
+	}
+
+	internal virtual Button device_ButtonSetDevice
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_ButtonSetDevice;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = device_ButtonSetDevice_Click;
+			if (_device_ButtonSetDevice != null)
+			{
+				_device_ButtonSetDevice.Click -= value2;
+			}
+			_device_ButtonSetDevice = value;
+			if (_device_ButtonSetDevice != null)
+			{
+				_device_ButtonSetDevice.Click += value2;
+			}
+		}
+	}
+
+	internal virtual Button device_ButtonGetDevice
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_ButtonGetDevice;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = device_ButtonGetDevice_Click;
+			if (_device_ButtonGetDevice != null)
+			{
+				_device_ButtonGetDevice.Click -= value2;
+			}
+			_device_ButtonGetDevice = value;
+			if (_device_ButtonGetDevice != null)
+			{
+				_device_ButtonGetDevice.Click += value2;
+			}
+		}
+	}
+
+	internal virtual ComboBox device_ComboBoxAudio
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_ComboBoxAudio;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_ComboBoxAudio = value;
+		}
+	}
+
+	internal virtual Label device_LabelLCD
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_LabelLCD;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_LabelLCD = value;
+		}
+	}
+
+	internal virtual Label device_LabelSswait
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_LabelSswait;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_LabelSswait = value;
+		}
+	}
+
+	internal virtual Label device_LabelAudioLvl
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_LabelAudioLvl;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_LabelAudioLvl = value;
+		}
+	}
+
+	internal virtual Label device_LabelGRPS
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _device_LabelGRPS;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_device_LabelGRPS = value;
+		}
+	}
+
+	internal virtual TabPage TabPageDateTime
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _TabPageDateTime;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_TabPageDateTime = value;
+		}
+	}
+
+	internal virtual Button datetime_ButtonCurrentTime
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _datetime_ButtonCurrentTime;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = datetime_ButtonCurrentTime_Click;
+			if (_datetime_ButtonCurrentTime != null)
+			{
+				_datetime_ButtonCurrentTime.Click -= value2;
+			}
+			_datetime_ButtonCurrentTime = value;
+			if (_datetime_ButtonCurrentTime != null)
+			{
+				_datetime_ButtonCurrentTime.Click += value2;
+			}
+		}
+	}
+
+	internal virtual Button datetime_ButtonCurrentDt
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _datetime_ButtonCurrentDt;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = datetime_ButtonCurrentDt_Click;
+			if (_datetime_ButtonCurrentDt != null)
+			{
+				_datetime_ButtonCurrentDt.Click -= value2;
+			}
+			_datetime_ButtonCurrentDt = value;
+			if (_datetime_ButtonCurrentDt != null)
+			{
+				_datetime_ButtonCurrentDt.Click += value2;
+			}
+		}
+	}
+
+	internal virtual Button datetime_ButtonSetTime
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _datetime_ButtonSetTime;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = datetime_ButtonSetTime_Click;
+			if (_datetime_ButtonSetTime != null)
+			{
+				_datetime_ButtonSetTime.Click -= value2;
+			}
+			_datetime_ButtonSetTime = value;
+			if (_datetime_ButtonSetTime != null)
+			{
+				_datetime_ButtonSetTime.Click += value2;
+			}
+		}
+	}
+
+	internal virtual Button datetime_ButtonGetTime
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _datetime_ButtonGetTime;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = datetime_ButtonGetTime_Click;
+			if (_datetime_ButtonGetTime != null)
+			{
+				_datetime_ButtonGetTime.Click -= value2;
+			}
+			_datetime_ButtonGetTime = value;
+			if (_datetime_ButtonGetTime != null)
+			{
+				_datetime_ButtonGetTime.Click += value2;
+			}
+		}
+	}
+
+	internal virtual Button datetime_ButtonSetDate
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _datetime_ButtonSetDate;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = datetime_ButtonSetDate_Click;
+			if (_datetime_ButtonSetDate != null)
+			{
+				_datetime_ButtonSetDate.Click -= value2;
+			}
+			_datetime_ButtonSetDate = value;
+			if (_datetime_ButtonSetDate != null)
+			{
+				_datetime_ButtonSetDate.Click += value2;
+			}
+		}
+	}
+
+	internal virtual Button datetime_ButtonGetDate
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _datetime_ButtonGetDate;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = datetime_ButtonGetDate_Click;
+			if (_datetime_ButtonGetDate != null)
+			{
+				_datetime_ButtonGetDate.Click -= value2;
+			}
+			_datetime_ButtonGetDate = value;
+			if (_datetime_ButtonGetDate != null)
+			{
+				_datetime_ButtonGetDate.Click += value2;
+			}
+		}
+	}
+
+	internal virtual DateTimePicker datetime_DateTimePickerTime
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _datetime_DateTimePickerTime;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_datetime_DateTimePickerTime = value;
+		}
+	}
+
+	internal virtual DateTimePicker datetime_DateTimePickerDate
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _datetime_DateTimePickerDate;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_datetime_DateTimePickerDate = value;
+		}
+	}
+
+	internal virtual Label datetime_LabelTime
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _datetime_LabelTime;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_datetime_LabelTime = value;
+		}
+	}
+
+	internal virtual Label datetime_LabelDate
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _datetime_LabelDate;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_datetime_LabelDate = value;
+		}
+	}
+
+	internal virtual TabPage TabPageSysInfo
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _TabPageSysInfo;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_TabPageSysInfo = value;
+		}
+	}
+
+	internal virtual Button sysinfo_btnLockDoor
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _sysinfo_btnLockDoor;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = sysinfo_btnLockDoor_Click;
+			if (_sysinfo_btnLockDoor != null)
+			{
+				_sysinfo_btnLockDoor.Click -= value2;
+			}
+			_sysinfo_btnLockDoor = value;
+			if (_sysinfo_btnLockDoor != null)
+			{
+				_sysinfo_btnLockDoor.Click += value2;
+			}
+		}
+	}
+
+	internal virtual Button sysinfo_btnUnlockDoor
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _sysinfo_btnUnlockDoor;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = sysinfo_btnUnlockDoor_Click;
+			if (_sysinfo_btnUnlockDoor != null)
+			{
+				_sysinfo_btnUnlockDoor.Click -= value2;
+			}
+			_sysinfo_btnUnlockDoor = value;
+			if (_sysinfo_btnUnlockDoor != null)
+			{
+				_sysinfo_btnUnlockDoor.Click += value2;
+			}
+		}
+	}
+
+	internal virtual TextBox sysinfo_txtUnlockTime
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _sysinfo_txtUnlockTime;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_sysinfo_txtUnlockTime = value;
+		}
+	}
+
+	internal virtual RichTextBox sysinfo_RichTextBoxSysInfo
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _sysinfo_RichTextBoxSysInfo;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_sysinfo_RichTextBoxSysInfo = value;
+		}
+	}
+
+	internal virtual Label sysinfo_lblUnlockDoor
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _sysinfo_lblUnlockDoor;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_sysinfo_lblUnlockDoor = value;
+		}
+	}
+
+	internal virtual Button sysinfo_ButtonUpdate
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _sysinfo_ButtonUpdate;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = sysinfo_ButtonUpdate_Click;
+			if (_sysinfo_ButtonUpdate != null)
+			{
+				_sysinfo_ButtonUpdate.Click -= value2;
+			}
+			_sysinfo_ButtonUpdate = value;
+			if (_sysinfo_ButtonUpdate != null)
+			{
+				_sysinfo_ButtonUpdate.Click += value2;
+			}
+		}
+	}
+
+	internal virtual Button sysinfo_Button_Restart
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _sysinfo_Button_Restart;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = sysinfo_Button_Restart_Click;
+			if (_sysinfo_Button_Restart != null)
+			{
+				_sysinfo_Button_Restart.Click -= value2;
+			}
+			_sysinfo_Button_Restart = value;
+			if (_sysinfo_Button_Restart != null)
+			{
+				_sysinfo_Button_Restart.Click += value2;
+			}
+		}
+	}
+
+	internal virtual Button sysinfo_ButtonGet
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _sysinfo_ButtonGet;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = sysinfo_ButtonGet_Click;
+			if (_sysinfo_ButtonGet != null)
+			{
+				_sysinfo_ButtonGet.Click -= value2;
+			}
+			_sysinfo_ButtonGet = value;
+			if (_sysinfo_ButtonGet != null)
+			{
+				_sysinfo_ButtonGet.Click += value2;
+			}
+		}
+	}
+
+	internal virtual Button btnUploadUsers
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _btnUploadUsers;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = btnUploadUsers_Click;
+			if (_btnUploadUsers != null)
+			{
+				_btnUploadUsers.Click -= value2;
+			}
+			_btnUploadUsers = value;
+			if (_btnUploadUsers != null)
+			{
+				_btnUploadUsers.Click += value2;
+			}
+		}
+	}
+
+	internal virtual TextBox txtFP
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _txtFP;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_txtFP = value;
+		}
+	}
+
+	internal virtual Label Label3
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _Label3;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_Label3 = value;
+		}
+	}
+
+	internal virtual TextBox txtWiFiStatus
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _txtWiFiStatus;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_txtWiFiStatus = value;
+		}
+	}
+
+	internal virtual Label Label2
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _Label2;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_Label2 = value;
+		}
+	}
+
+	internal virtual Button btnDisableWifi
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _btnDisableWifi;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = btnDisableWifi_Click;
+			if (_btnDisableWifi != null)
+			{
+				_btnDisableWifi.Click -= value2;
+			}
+			_btnDisableWifi = value;
+			if (_btnDisableWifi != null)
+			{
+				_btnDisableWifi.Click += value2;
+			}
+		}
+	}
+
+	internal virtual Button btnEnableWifi
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _btnEnableWifi;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = btnEnableWifi_Click;
+			if (_btnEnableWifi != null)
+			{
+				_btnEnableWifi.Click -= value2;
+			}
+			_btnEnableWifi = value;
+			if (_btnEnableWifi != null)
+			{
+				_btnEnableWifi.Click += value2;
+			}
+		}
+	}
+
+	internal virtual TextBox txtFace
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _txtFace;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_txtFace = value;
+		}
+	}
+
+	internal virtual Label Label4
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _Label4;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_Label4 = value;
+		}
+	}
+
+	internal virtual TextBox txtWifiSecurity
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _txtWifiSecurity;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_txtWifiSecurity = value;
+		}
+	}
+
+	internal virtual Label Label7
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _Label7;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			_Label7 = value;
+		}
+	}
+
+	internal virtual Button ButtonGetUserCount
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _ButtonGetUserCount;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = ButtonGetUserCount_Click;
+			if (_ButtonGetUserCount != null)
+			{
+				_ButtonGetUserCount.Click -= value2;
+			}
+			_ButtonGetUserCount = value;
+			if (_ButtonGetUserCount != null)
+			{
+				_ButtonGetUserCount.Click += value2;
+			}
+		}
+	}
+
+	internal virtual Button ButtonGetTransactionCount
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _ButtonGetTransactionCount;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = ButtonGetTransactionCount_Click;
+			if (_ButtonGetTransactionCount != null)
+			{
+				_ButtonGetTransactionCount.Click -= value2;
+			}
+			_ButtonGetTransactionCount = value;
+			if (_ButtonGetTransactionCount != null)
+			{
+				_ButtonGetTransactionCount.Click += value2;
+			}
+		}
+	}
+
+	internal virtual Button btnClearAdmin
+	{
+		[DebuggerNonUserCode]
+		get
+		{
+			return _btnClearAdmin;
+		}
+		[MethodImpl(MethodImplOptions.Synchronized)]
+		[DebuggerNonUserCode]
+		set
+		{
+			EventHandler value2 = btnClearAdmin_Click;
+			if (_btnClearAdmin != null)
+			{
+				_btnClearAdmin.Click -= value2;
+			}
+			_btnClearAdmin = value;
+			if (_btnClearAdmin != null)
+			{
+				_btnClearAdmin.Click += value2;
+			}
+		}
+	}
+
+	private void GalneNiaDemo_Load(object sender, EventArgs e)
+	{
+		Client.objPunchDelegate = PunchTriggerMethod;
+		foreach (Control item in TabControlAPIs.Controls)
+		{
+			item.Enabled = false;
+		}
+		ur_ComboBoxAccLvl.SelectedIndex = 0;
+		ur_ComboBoxAuthMode.SelectedIndex = 1;
+		device_ComboBoxAudio.SelectedIndex = 2;
+		web_ComboBoxFpAuth.SelectedIndex = 0;
+		tr_DateTimePickerFrom.Value = DateAndTime.Now.AddMonths(-1);
+		tr_DateTimePickerTo.Value = DateAndTime.Now;
+		DateTimePicker dateTimePicker = ur_DTPickerExpDt;
+		DateTime.TryParse("4000-01-01", out var result);
+		dateTimePicker.Value = result;
+		List<ComboBoxValue> list = new List<ComboBoxValue>();
+		ComboBoxValue item2 = new ComboBoxValue();
+		item2.Name = "";
+		item2.Value = "";
+		list.Add(item2);
+		ComboBoxValue item3 = new ComboBoxValue();
+		item3.Name = "EM";
+		item3.Value = "Proxy";
+		list.Add(item3);
+		ComboBoxValue item4 = new ComboBoxValue();
+		item4.Name = "Mifare";
+		item4.Value = "MifarePlain";
+		list.Add(item4);
+		ComboBoxValue item5 = new ComboBoxValue();
+		item5.Name = "Digant Mifare";
+		item5.Value = "MifareDigant";
+		list.Add(item5);
+		ComboBoxValue item6 = new ComboBoxValue();
+		item6.Name = "HID Multi Class";
+		item6.Value = "HIDiClassSE";
+		list.Add(item6);
+		ComboBoxValue item7 = new ComboBoxValue();
+		item7.Name = "QR Reader";
+		item7.Value = "QrMotorola";
+		list.Add(item7);
+		device_ComboBoxCardReaderType.DataSource = list;
+		device_ComboBoxCardReaderType.DisplayMember = "Name";
+		device_ComboBoxCardReaderType.ValueMember = "Value";
+	}
+}
