@@ -169,8 +169,12 @@ Friend Class GalneNiaXmlParser
                             End If
                             If xmlParse.NodeType = Xml.XmlNodeType.Element Then
                                 fieldName.Add(xmlParse.Name)
-                                xmlParse.Read()
-                                fieldVal.Add(xmlParse.Value)
+                                If xmlParse.IsEmptyElement Then
+                                    fieldVal.Add("")
+                                Else
+                                    xmlParse.Read()
+                                    fieldVal.Add(xmlParse.Value)
+                                End If
                             End If
                         End While
                     End If

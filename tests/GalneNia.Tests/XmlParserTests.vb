@@ -3,7 +3,7 @@ Public Class XmlParserTests
     Public Sub CreateThenParseGivesTheRecordsBack()
         Dim parser As New GalneNiaXmlParser()
         Dim names As New List(Of String) From {"UserId", "UserName", "UserId", "UserName"}
-        Dim values As New List(Of String) From {"1", "Ann", "2", "Bob"}
+        Dim values As New List(Of String) From {"1", "", "2", "Bob"}
         Dim xml As String = ""
         Assert.Equal(0S, parser.CreateXml(names, values, xml))
         Assert.StartsWith("<Auth><Data>", xml)
