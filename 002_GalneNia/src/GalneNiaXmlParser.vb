@@ -77,62 +77,98 @@ Friend Class GalneNiaXmlParser
 
             Dim ascii As New System.Text.ASCIIEncoding()
             Dim xmlString As String = Stringwriter.GetStringBuilder().ToString()
-
-            If IsCompress = True Then
-                Dim arrData As Byte() = System.Text.Encoding.[Default].GetBytes(xmlString)
-                Dim arrLength As Byte() = BitConverter.GetBytes(arrData.Length)
-                If BitConverter.IsLittleEndian Then
-                    Array.Reverse(arrLength)
-                End If
-
-                arrData = ZlibCompress(arrData)
-
-                Dim count As Integer = arrData.Length
-                Dim FinalData() As Byte = New Byte(count + arrLength.Length) {}
-
-                arrLength.CopyTo(FinalData, 0)
-                arrData.CopyTo(FinalData, arrLength.Length)
-                Array.Resize(FinalData, FinalData.Length - 1)
-
-                xmlString = Convert.ToBase64String(FinalData)
-
-            End If
-
-            Dim encrypted As Byte()
-            Dim encryptor As System.Security.Cryptography.ICryptoTransform = aesEncryptObj.CreateEncryptor(aesEncryptObj.Key, aesEncryptObj.IV)
-            Using msEncrypt As New System.IO.MemoryStream()
-                Using csEncrypt As New System.Security.Cryptography.CryptoStream(msEncrypt, encryptor, System.Security.Cryptography.CryptoStreamMode.Write)
-                    Using swEncrypt As New System.IO.StreamWriter(csEncrypt)
-                        swEncrypt.Write(xmlString) 'data encyption
-                    End Using
-                    encrypted = msEncrypt.ToArray()
-                End Using
-            End Using
-
-
-            Dim Stringwriter2 As System.IO.StringWriter = New System.IO.StringWriter()
-            Dim xmlWriter2 As System.Xml.XmlWriter = System.Xml.XmlWriter.Create(Stringwriter2, xmlWriterSettings)
-            xmlWriter2.WriteStartElement("Auth") 'start: <Auth>
-            xmlWriter2.WriteElementString("Data", Convert.ToBase64String(encrypted)) 'element: <Data>le3pc0bo7TdCDWG0nu0VBQ==</Data>
-            xmlWriter2.WriteEndElement() ' </Auth>
-            xmlWriter2.Flush()
-            xmlWriter2.Close()
-            xmlstr = Stringwriter2.GetStringBuilder().ToString() '<Auth><Data>le3pc0bo7TdCDWG0nu0VBQ==</Data></Auth>
             Stringwriter.Close()
-            Return 0
+            Return EncodeXml(xmlString, xmlstr, IsCompress, False)
         Catch ex As Exception
         End Try
 
     End Function
     ''' <summary>
+    ''' Encodes the records that AddXmlRecord gathered in xmlstr; with IsDataOnly the result is the
+    ''' encrypted text alone, as a web-mode post carries it inside its Data element.
+    ''' </summary>
+    Public Function CreateXml(ByRef xmlstr As String, ByVal IsCompress As Boolean, ByVal IsDataOnly As Boolean) As Short
+        Try
+            Return EncodeXml("<ISS>" & xmlstr & "</ISS>", xmlstr, IsCompress, IsDataOnly)
+        Catch ex As Exception
+            Return -1
+        End Try
+    End Function
+    ''' <summary>
+    ''' Appends one record of the given fields to xmlstr.
+    ''' </summary>
+    Public Sub AddXmlRecord(ByVal fieldName As List(Of String), ByVal fieldVal As List(Of String), ByRef xmlstr As String)
+        Dim Stringwriter As System.IO.StringWriter = New System.IO.StringWriter()
+        Dim xmlWriterSettings As New System.Xml.XmlWriterSettings()
+        xmlWriterSettings.OmitXmlDeclaration = True
+        xmlWriterSettings.ConformanceLevel = System.Xml.ConformanceLevel.Fragment
+        Using xmlWriter As System.Xml.XmlWriter = System.Xml.XmlWriter.Create(Stringwriter, xmlWriterSettings)
+            xmlWriter.WriteStartElement("Record")
+            For i As Integer = 0 To fieldName.Count - 1
+                xmlWriter.WriteElementString(fieldName(i), fieldVal(i))
+            Next
+            xmlWriter.WriteEndElement()
+        End Using
+        xmlstr &= Stringwriter.ToString()
+    End Sub
+    Private Function EncodeXml(ByVal xmlString As String, ByRef xmlstr As String, ByVal IsCompress As Boolean, ByVal IsDataOnly As Boolean) As Short
+        If IsCompress = True Then
+            Dim arrData As Byte() = System.Text.Encoding.[Default].GetBytes(xmlString)
+            Dim arrLength As Byte() = BitConverter.GetBytes(arrData.Length)
+            If BitConverter.IsLittleEndian Then
+                Array.Reverse(arrLength)
+            End If
+
+            arrData = ZlibCompress(arrData)
+
+            Dim count As Integer = arrData.Length
+            Dim FinalData() As Byte = New Byte(count + arrLength.Length) {}
+
+            arrLength.CopyTo(FinalData, 0)
+            arrData.CopyTo(FinalData, arrLength.Length)
+            Array.Resize(FinalData, FinalData.Length - 1)
+
+            xmlString = Convert.ToBase64String(FinalData)
+
+        End If
+
+        Dim encrypted As Byte()
+        Dim encryptor As System.Security.Cryptography.ICryptoTransform = aesEncryptObj.CreateEncryptor(aesEncryptObj.Key, aesEncryptObj.IV)
+        Using msEncrypt As New System.IO.MemoryStream()
+            Using csEncrypt As New System.Security.Cryptography.CryptoStream(msEncrypt, encryptor, System.Security.Cryptography.CryptoStreamMode.Write)
+                Using swEncrypt As New System.IO.StreamWriter(csEncrypt)
+                    swEncrypt.Write(xmlString) 'data encyption
+                End Using
+                encrypted = msEncrypt.ToArray()
+            End Using
+        End Using
+
+
+        If IsDataOnly Then
+            xmlstr = Convert.ToBase64String(encrypted)
+            Return 0
+        End If
+        Dim xmlWriterSettings As New System.Xml.XmlWriterSettings()
+        xmlWriterSettings.OmitXmlDeclaration = True
+        Dim Stringwriter2 As System.IO.StringWriter = New System.IO.StringWriter()
+        Dim xmlWriter2 As System.Xml.XmlWriter = System.Xml.XmlWriter.Create(Stringwriter2, xmlWriterSettings)
+        xmlWriter2.WriteStartElement("Auth") 'start: <Auth>
+        xmlWriter2.WriteElementString("Data", Convert.ToBase64String(encrypted)) 'element: <Data>le3pc0bo7TdCDWG0nu0VBQ==</Data>
+        xmlWriter2.WriteEndElement() ' </Auth>
+        xmlWriter2.Flush()
+        xmlWriter2.Close()
+        xmlstr = Stringwriter2.GetStringBuilder().ToString() '<Auth><Data>le3pc0bo7TdCDWG0nu0VBQ==</Data></Auth>
+        Return 0
+    End Function
+    ''' <summary>
     ''' Parse xml data to get array
     ''' </summary>
-    Public Function ParseXml(ByRef fieldName As List(Of String), ByRef fieldVal As List(Of String), ByVal xmlstr As String, Optional ByVal IsCompress As Boolean = True) As Short
+    Public Function ParseXml(ByRef fieldName As List(Of String), ByRef fieldVal As List(Of String), ByVal xmlstr As String, Optional ByVal IsCompress As Boolean = True, Optional ByVal IsDataOnly As Boolean = False) As Short
         Dim encryMsg As String
         Try
             encryMsg = ""
             Dim decryptor As System.Security.Cryptography.ICryptoTransform = aesEncryptObj.CreateDecryptor(aesEncryptObj.Key, aesEncryptObj.IV)
-            Dim xmlTextReader As System.Xml.XmlReader = System.Xml.XmlReader.Create(New System.IO.StringReader(xmlstr)) 'reader from string
+            Dim xmlTextReader As System.Xml.XmlReader = System.Xml.XmlReader.Create(New System.IO.StringReader(If(IsDataOnly, "<Data>" & xmlstr & "</Data>", xmlstr))) 'reader from string
             Using xmlTextReader
                 While xmlTextReader.Read()
                     If xmlTextReader.Name = "Data" And xmlTextReader.NodeType = Xml.XmlNodeType.Element Then

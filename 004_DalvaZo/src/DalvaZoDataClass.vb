@@ -3,15 +3,15 @@ Imports System.Reflection
 Imports System.Xml
 
 ''' <summary>
-''' One DalvaZoXmlParser instance is held for the object's lifetime, and setCommunicationPassword
+''' One GalneNiaXmlParser instance is held for the object's lifetime, and setCommunicationPassword
 ''' changes the key of that same instance.
 ''' </summary>
 Public Class DalvaZoDataParser
-    Private objXml As DalvaZoXmlParser
+    Private objXml As GalneNiaXmlParser
 
 
     Sub New()
-        objXml = New DalvaZoXmlParser()
+        objXml = New GalneNiaXmlParser()
     End Sub
     Public Function setCommunicationPassword(ByVal password As String) As Boolean
         ' An empty password clears the key and succeeds. Nothing throws on Length, so callers must
@@ -80,7 +80,7 @@ Public Class DalvaZoDataParser
         Return errClass
     End Function
 
-    Public Function exportUserList(ByVal encryptedData As String, ByRef userList As List(Of DalvaZoUser)) As DalvaZoErrorClass
+    Public Function exportUserList(ByVal encryptedData As String, ByRef userList As List(Of GalneNiaUser)) As DalvaZoErrorClass
         Dim errClass As New DalvaZoErrorClass
         errClass.errType = DalvaZoErrorClass.ErrorType.SUCCESS
         errClass.msg = "Success"
@@ -95,7 +95,7 @@ Public Class DalvaZoDataParser
             If (numOfColumns > 0) Then
                 Dim firstItem As String = colNames(0)
                 Dim lastItem As String = colNames(numOfColumns - 1)
-                Dim user As DalvaZoUser = Nothing
+                Dim user As GalneNiaUser = Nothing
                 For i As Integer = 0 To numOfColumns - 1
                     ' A new user starts each time the first column's name comes round again, and
                     ' it is added to the list only when the last column's name is seen. Every
@@ -103,7 +103,7 @@ Public Class DalvaZoDataParser
                     ' For UserId,Name,Card,UserId,Name,UserId,Name,Card the middle record never
                     ' reaches Card and is replaced before being added, so the list gets two users.
                     If (firstItem = colNames(i)) Then
-                        user = New DalvaZoUser()
+                        user = New GalneNiaUser()
                     End If
                     Dim pinfo As PropertyInfo = user.[GetType]().GetProperty(colNames(i))
 
@@ -134,7 +134,7 @@ Public Class DalvaZoDataParser
 
         Return errClass
     End Function
-    Public Function exportUser(ByVal encryptedData As String, ByRef userInfo As DalvaZoUser) As DalvaZoErrorClass
+    Public Function exportUser(ByVal encryptedData As String, ByRef userInfo As GalneNiaUser) As DalvaZoErrorClass
         Dim errClass As New DalvaZoErrorClass
         errClass.errType = DalvaZoErrorClass.ErrorType.SUCCESS
         errClass.msg = "Success"
@@ -243,7 +243,7 @@ Public Class DalvaZoDataParser
 
         Return errClass
     End Function
-    Public Function exportTransactionLogs(ByVal encryptedData As String, ByRef logList As List(Of DalvaZoTransaction)) As DalvaZoErrorClass
+    Public Function exportTransactionLogs(ByVal encryptedData As String, ByRef logList As List(Of GalneNiaTransaction)) As DalvaZoErrorClass
         Dim errClass As New DalvaZoErrorClass
         errClass.errType = DalvaZoErrorClass.ErrorType.SUCCESS
         errClass.msg = "Success"
@@ -258,10 +258,10 @@ Public Class DalvaZoDataParser
             If (numOfColumns > 0) Then
                 firstItem = colNames(0)
                 lastItem = colNames(numOfColumns - 1)
-                Dim log As DalvaZoTransaction = Nothing
+                Dim log As GalneNiaTransaction = Nothing
                 For i As Integer = 0 To numOfColumns - 1
                     If (firstItem = colNames(i)) Then
-                        log = New DalvaZoTransaction()
+                        log = New GalneNiaTransaction()
                     End If
                     Dim pinfo As PropertyInfo = log.[GetType]().GetProperty(colNames(i))
 
@@ -321,7 +321,7 @@ Public Class DalvaZoDataParser
         Return errClass
     End Function
 
-    Public Function importUpdateUserData(ByVal serialNumber As String, ByVal pageName As String, ByVal operationId As Int32, ByVal userInfo As DalvaZoUser, ByRef xmlstr As String) As DalvaZoErrorClass
+    Public Function importUpdateUserData(ByVal serialNumber As String, ByVal pageName As String, ByVal operationId As Int32, ByVal userInfo As GalneNiaUser, ByRef xmlstr As String) As DalvaZoErrorClass
         Dim errClass As New DalvaZoErrorClass
         errClass.errType = DalvaZoErrorClass.ErrorType.SUCCESS
         errClass.msg = "Success"
@@ -511,7 +511,7 @@ Public Class DalvaZoDataParser
         objXml.AddXmlRecord(colNames, colValues, xmlstr)
         Return errClass
     End Function
-    Public Function importFpAuthResult(ByVal serialNumber As String, ByVal pageName As String, ByVal userInfo As DalvaZoUser, ByRef xmlstr As String) As DalvaZoErrorClass
+    Public Function importFpAuthResult(ByVal serialNumber As String, ByVal pageName As String, ByVal userInfo As GalneNiaUser, ByRef xmlstr As String) As DalvaZoErrorClass
         Dim errClass As New DalvaZoErrorClass
         errClass.errType = DalvaZoErrorClass.ErrorType.SUCCESS
         errClass.msg = "Success"

@@ -40,6 +40,7 @@ Public Class ConnectionTests
         Using t As New TerminalFixture()
             Dim punched As String = Nothing
             t.Client.objPunchDelegate = Sub(sender, text) punched = text
+            t.Client.getUserIdList(New List(Of String))
             t.Terminal.Punch("42")
             TerminalFixture.WaitFor(Function() punched IsNot Nothing)
             Assert.Equal("42", punched)
