@@ -13,10 +13,10 @@ Partial Public Class GalneNiaDemo
     Private Sub checkError(ByVal err As GalneNiaErrorClass)
         Dim status As String
         Select Case err.errType
-            Case GalneNiaErrorClass.ErrorType.SDK_SUCCESS
+            Case GalneNiaErrorClass.ErrorType.SUCCESS
                 status = err.msg
                 MessageBox.Show(status, "Done", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Case GalneNiaErrorClass.ErrorType.SDK_CONNECTION_ERROR
+            Case GalneNiaErrorClass.ErrorType.CONNECTION_ERROR
                 printMessage("Error : Connection error.")
                 MessageBox.Show("Connection Error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Case Else
@@ -232,7 +232,7 @@ Partial Public Class GalneNiaDemo
         ' selection and the rest of the settings still load.
         Try
             ' The combo index is the underlying integer of the audio enum value.
-            device_ComboBoxAudio.SelectedIndex = Convert.ToInt32(CType(settings.AudioLevel, GalneNiaDeviceSettings.DeviceSettingEnumAudio))
+            device_ComboBoxAudio.SelectedIndex = Convert.ToInt32(CType(settings.AudioLevel, GalneNiaDeviceSettings.AudioStatus))
         Catch ex As Exception
         End Try
         device_TextBoxSrwait.Text = CStr(settings.ScreensaverWaitTime)
@@ -302,7 +302,7 @@ Partial Public Class GalneNiaDemo
             ' checkError shows its dialog before the UI switches to connected; the tabs are
             ' enabled only on success.
             checkError(err)
-            If err.errType = GalneNiaErrorClass.ErrorType.SDK_SUCCESS Then
+            If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
                 connectSignal()
             End If
 
@@ -315,7 +315,7 @@ Partial Public Class GalneNiaDemo
         Dim err As GalneNiaErrorClass = Client.Disconnect()
         checkError(err)
         'change status
-        If err.errType = GalneNiaErrorClass.ErrorType.SDK_SUCCESS Then
+        If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             disconnectSignal()
         End If
 
@@ -343,7 +343,7 @@ Partial Public Class GalneNiaDemo
         Dim err As GalneNiaErrorClass = Client.getUsersList(users, -1, DateTime.MinValue)
         printTime("GetUserList Receive")
 
-        If err.errType = GalneNiaErrorClass.ErrorType.SDK_SUCCESS Then
+        If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             loadTable(Of GalneNiaUser)(users)
             users.Clear()
         End If
@@ -361,7 +361,7 @@ Partial Public Class GalneNiaDemo
             printTime("GetUserDetails Start")
             Dim err As GalneNiaErrorClass = Client.getUserDetails(ur_TextBoxUserId.Text, user)
             printTime("GetUserDetails Receive")
-            If err.errType = GalneNiaErrorClass.ErrorType.SDK_SUCCESS Then
+            If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
                 users.Add(user)
                 loadTable(Of GalneNiaUser)(users)
                 loadUserDetails(user)
@@ -420,7 +420,7 @@ Partial Public Class GalneNiaDemo
         printTime("GetGroups Start")
         Dim err As GalneNiaErrorClass = Client.getGroupList(groups)
         printTime("GetGroups Receive")
-        If err.errType = GalneNiaErrorClass.ErrorType.SDK_SUCCESS Then
+        If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             loadTable(Of GalneNiaGroup)(groups)
             groups.Clear()
         End If
@@ -482,7 +482,7 @@ Partial Public Class GalneNiaDemo
         ' The whole group list is fetched to find the code for this id; if no group matches, no
         ' dialog and no message is shown.
         err = Client.getGroupList(groups)
-        If err.errType = GalneNiaErrorClass.ErrorType.SDK_SUCCESS Then
+        If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             For i As Integer = 0 To groups.Count - 1
                 If groups(i).GroupId = gId Then
                     Dim groupTimezone = New GroupTimezones()
@@ -508,7 +508,7 @@ Partial Public Class GalneNiaDemo
         printTime("GetFunctions Start")
         Dim err As GalneNiaErrorClass = Client.getFunctionList(functions)
         printTime("GetFunctions End")
-        If err.errType = GalneNiaErrorClass.ErrorType.SDK_SUCCESS Then
+        If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             loadTable(Of GalneNiaFunction)(functions)
             functions.Clear()
         End If

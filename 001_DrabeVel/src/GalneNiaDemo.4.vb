@@ -50,7 +50,7 @@ Partial Public Class GalneNiaDemo
         While dtFrom < dtTo
             Dim transactionList As New List(Of GalneNiaTransaction)
             err = Client.getTransactionLogs(dtFrom, dtTo, transactionList, 0)
-            If err.errType = GalneNiaErrorClass.ErrorType.ERR_OK Then
+            If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
                 For i = 0 To transactionList.Count - 1
 
                     ' A record past the end of the range is not kept. Setting dtFrom to dtTo makes
@@ -68,10 +68,10 @@ Partial Public Class GalneNiaDemo
                         dtFrom = DateTime.Parse(transactionList.Item(i).TDate)
                     End If
                 Next
-            ElseIf err.errType = GalneNiaErrorClass.ErrorType.ERR_TR_NODATA And transactionAllList.Count > 0 Then
+            ElseIf err.errType = GalneNiaErrorClass.ErrorType.NORECODRFOUND And transactionAllList.Count > 0 Then
                 ' The error is rewritten to OK so that the table below is filled and checkError
                 ' reports "Finished." rather than the no-data condition.
-                err.errType = GalneNiaErrorClass.ErrorType.ERR_OK
+                err.errType = GalneNiaErrorClass.ErrorType.SUCCESS
                 err.msg = "Finished."
                 Exit While
             Else
@@ -80,7 +80,7 @@ Partial Public Class GalneNiaDemo
             End If
         End While
         printTime("GetTransactionLogs Receive")
-        If err.errType = GalneNiaErrorClass.ErrorType.ERR_OK Then
+        If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             loadTable(transactionAllList)
             transactionAllList.Clear()
         End If
@@ -114,7 +114,7 @@ Partial Public Class GalneNiaDemo
         printTime("GetNetworkSettings Start")
         Dim err As GalneNiaErrorClass = Client.getNetworkSettings(networksettings)
         printTime("GetNetworkSettings Receive")
-        If err.errType = GalneNiaErrorClass.ErrorType.ERR_OK Then
+        If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             networksettingsList.Add(networksettings)
             loadTable(networksettingsList)
             loadNetworkSettings(networksettings)
@@ -142,7 +142,7 @@ Partial Public Class GalneNiaDemo
             printTime("SetNetworkSettings Start")
             Dim err As GalneNiaErrorClass = Client.setNetworkSettings(networksettings)
             printTime("SetNetworkSettings End")
-            If err.errType = GalneNiaErrorClass.ErrorType.ERR_OK Then
+            If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
                 MessageBox.Show(err.msg, "Done", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 checkError(err)
@@ -159,7 +159,7 @@ Partial Public Class GalneNiaDemo
         printTime("GetWebSettings Start")
         Dim err As GalneNiaErrorClass = Client.getWebserverSettings(webserversettings)
         printTime("GetWebSettings Recevive")
-        If err.errType = GalneNiaErrorClass.ErrorType.ERR_OK Then
+        If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             webserversettingsList.Add(webserversettings)
             loadTable(webserversettingsList)
             loadWebSettings(webserversettings)
@@ -217,7 +217,7 @@ Partial Public Class GalneNiaDemo
         Dim err As GalneNiaErrorClass = Client.getGPRSSettings(gprssettings)
 
         printTime("GetGPRSSettings Receive")
-        If err.errType = GalneNiaErrorClass.ErrorType.ERR_OK Then
+        If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             gprssettingsList.Add(gprssettings)
             loadTable(gprssettingsList)
             loadGPRSSettings(gprssettings)
@@ -254,7 +254,7 @@ Partial Public Class GalneNiaDemo
         printTime("GetDeviceSettings Start")
         Dim err As GalneNiaErrorClass = Client.getDeviceSettings(devicesettings)
         printTime("GetDeviceSettings Receive")
-        If err.errType = GalneNiaErrorClass.ErrorType.ERR_OK Then
+        If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             devicesettingsList.Add(devicesettings)
             loadTable(devicesettingsList)
             loadDeviceSetting(devicesettings)
@@ -324,7 +324,7 @@ Partial Public Class GalneNiaDemo
         printTime("GetDate Start")
         Dim err As GalneNiaErrorClass = Client.getDeviceDate(getDate1)
         printTime("GetDate End")
-        If err.errType = GalneNiaErrorClass.ErrorType.ERR_OK Then
+        If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             ' Clearing the columns also discards the rows left by the previous request before the
             ' single Name/Value row is added.
             DataGridView.Columns.Clear()
@@ -360,7 +360,7 @@ Partial Public Class GalneNiaDemo
         printTime("GetTime Start")
         Dim err As GalneNiaErrorClass = Client.getDeviceTime(getTime1)
         printTime("GetTime End")
-        If err.errType = GalneNiaErrorClass.ErrorType.ERR_OK Then
+        If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             DataGridView.Columns.Clear()
             DataGridView.Columns.Add("Name", "Name")
             DataGridView.Columns.Add("Value", "Value")
@@ -408,7 +408,7 @@ Partial Public Class GalneNiaDemo
         checkError(err)
         ' After a successful restart the form treats the connection as gone and calls
         ' disconnectSignal. A failed restart leaves the connection state unchanged.
-        If err.errType = GalneNiaErrorClass.ErrorType.ERR_OK Then
+        If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             disconnectSignal()
         End If
         printMessage("")
@@ -430,7 +430,7 @@ Partial Public Class GalneNiaDemo
                 err = Client.updateFirmware(System.IO.File.ReadAllBytes(fsDlg.FileName))
                 printMessage("UpdateFirmware Receive")
                 checkError(err)
-                If (err.errType = GalneNiaErrorClass.ErrorType.ERR_OK) Then
+                If (err.errType = GalneNiaErrorClass.ErrorType.SUCCESS) Then
                 End If
                 printMessage("UpdateFirmware End")
                 printMessage("")
@@ -465,7 +465,7 @@ Partial Public Class GalneNiaDemo
             err = Client.unlockDoor(unlkSecs)
             printMessage("UnlockDoor Receive")
             checkError(err)
-            If (err.errType = GalneNiaErrorClass.ErrorType.ERR_OK) Then
+            If (err.errType = GalneNiaErrorClass.ErrorType.SUCCESS) Then
             End If
             printMessage("UnlockDoor End")
             printMessage("")
@@ -482,7 +482,7 @@ Partial Public Class GalneNiaDemo
         err = Client.lockDoor(unlkSecs)
         printMessage("LockDoor Receive")
         checkError(err)
-        If (err.errType = GalneNiaErrorClass.ErrorType.ERR_OK) Then
+        If (err.errType = GalneNiaErrorClass.ErrorType.SUCCESS) Then
         End If
         printMessage("LockDoor End")
         printMessage("")
@@ -496,7 +496,7 @@ Partial Public Class GalneNiaDemo
         Dim err As GalneNiaErrorClass = Client.getWifiSettings(settings)
 
         printTime("GetWifiSettings Receive")
-        If err.errType = GalneNiaErrorClass.ErrorType.ERR_OK Then
+        If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             wifiSettingsList.Add(settings)
             loadTable(wifiSettingsList)
             loadWifiSettings(settings)

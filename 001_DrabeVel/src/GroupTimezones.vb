@@ -66,7 +66,7 @@ Public Class GroupTimezones
 
         Err = mClient.getGroupTimezones(m_groupId, m_GroupTimezonesList)
 
-        If (Err.errType = GalneNiaErrorClass.ErrorType.NO_ERROR) Then
+        If (Err.errType = GalneNiaErrorClass.ErrorType.SUCCESS) Then
             displayTimeZones(m_GroupTimezonesList)
         Else
             result = 2
@@ -149,7 +149,7 @@ Public Class GroupTimezones
 
         Err = mClient.updateGroupTimezones(m_GroupTimezonesList)
 
-        If (Err.errType = GalneNiaErrorClass.ErrorType.NO_ERROR) Then
+        If (Err.errType = GalneNiaErrorClass.ErrorType.SUCCESS) Then
             MessageBox.Show("Time zones update successfully", "Done", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             result = 1
