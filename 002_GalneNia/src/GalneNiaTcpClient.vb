@@ -805,80 +805,90 @@ Public Class GalneNiaTcpClient
         Dim err As New GalneNiaErrorClass
         err.errType = GalneNiaErrorClass.ErrorType.SUCCESS
         err.msg = "Success"
-        ' A single request for offset 0 with limit 5. No further pages are requested, so only the
-        ' records in this one reply are added.
+        ' Pages of limit users are requested, the offset moving on by limit, until a reply brings
+        ' fewer than limit users. GroupId and fromDateTime are sent with every page.
         Dim limit As Integer = 5
+        Dim offset As Integer = 0
+        Dim pageCount As Integer = 0
         Dim asyncCount As Short = 617
         Dim ret As Integer = 0
         If ServerStatus Then
             Try
-                Dim parsedList As New List(Of String)
-                Dim valuesList As New List(Of String)
-                parsedList.Add("offset")
-                valuesList.Add(Convert.ToString(0))
-                parsedList.Add("limit")
-                valuesList.Add(Convert.ToString(limit))
-                If groupId >= 0 Then
-                    parsedList.Add("GroupId")
-                    valuesList.Add(Convert.ToString(groupId))
-                End If
-                If fromDate <> Nothing Then
-                    parsedList.Add("fromDateTime")
-                    valuesList.Add(fromDate.ToString("yyyy-MM-dd HH:mm:ss.fff"))
-                End If
-                Dim recString As String = ""
-                Dim xmlString As String = ""
-                If objXml.CreateXml(parsedList, valuesList, xmlString, True) = 0 Then
-                    ret = SendMessage(xmlString, recString, asyncCount)
-                    If ret = 0 Then
-                        parsedList.Clear()
-                        valuesList.Clear()
-                        ret = objXml.ParseXml(parsedList, valuesList, recString, True)
-                        Dim listCount = parsedList.Count
-                        If ret = 0 And listCount > 0 Then
-                            ' Records arrive as one flat tag list. A new object starts at each
-                            ' repeat of the first tag and is added at each occurrence of the last
-                            ' tag. Example: UserId, Name, Card, UserId, Name, Card gives two
-                            ' users. Every record must begin with the same tag and end with the
-                            ' same tag; a record missing the last tag is not added.
-                            Dim lastIndex As String = parsedList(0)
-                            Dim lastValue As String = parsedList(listCount - 1)
-
-                            Dim tmpUser As GalneNiaUser
-                            For indx As Integer = 0 To listCount - 1
-                                If (lastIndex = parsedList(indx)) Then
-                                    tmpUser = New GalneNiaUser
-                                End If
-
-                                Dim prInf As PropertyInfo = tmpUser.GetType().GetProperty(parsedList(indx))
-                                Try
-                                    prInf.SetValue(tmpUser, Convert.ChangeType(valuesList(indx), prInf.PropertyType), Nothing)
-                                Catch ex As Exception
-
-                                End Try
-                                If lastValue = parsedList(indx) Then
-                                    ' Appends to the caller's list without clearing it, so
-                                    ' userList must be an existing list.
-                                    userList.Add(tmpUser)
-                                End If
-                            Next
-                        Else
-                            ' NORECODRFOUND is reported only when the caller's list is empty too.
-                            If userList.Count = 0 Then
-                                err.errType = GalneNiaErrorClass.ErrorType.NORECODRFOUND
-                                err.msg = "No Data received"
-                            End If
-                        End If
-                    ElseIf ret = 1 Then
-                        getError(err, recString)
-                    ElseIf ret = -1 Then
-                        err.errType = GalneNiaErrorClass.ErrorType.UNKNOWNEROR
-                        err.msg = "TimeOut Error"
+                Do
+                    pageCount = 0
+                    Dim parsedList As New List(Of String)
+                    Dim valuesList As New List(Of String)
+                    parsedList.Add("offset")
+                    valuesList.Add(Convert.ToString(offset))
+                    parsedList.Add("limit")
+                    valuesList.Add(Convert.ToString(limit))
+                    If groupId >= 0 Then
+                        parsedList.Add("GroupId")
+                        valuesList.Add(Convert.ToString(groupId))
                     End If
-                Else
-                    err.errType = GalneNiaErrorClass.ErrorType.UNKNOWNEROR
-                    err.msg = "Encoding Error"
-                End If
+                    If fromDate <> Nothing Then
+                        parsedList.Add("fromDateTime")
+                        valuesList.Add(fromDate.ToString("yyyy-MM-dd HH:mm:ss.fff"))
+                    End If
+                    Dim recString As String = ""
+                    Dim xmlString As String = ""
+                    If objXml.CreateXml(parsedList, valuesList, xmlString, True) = 0 Then
+                        ret = SendMessage(xmlString, recString, asyncCount)
+                        If ret = 0 Then
+                            parsedList.Clear()
+                            valuesList.Clear()
+                            ret = objXml.ParseXml(parsedList, valuesList, recString, True)
+                            Dim listCount = parsedList.Count
+                            If ret = 0 And listCount > 0 Then
+                                ' Records arrive as one flat tag list. A new object starts at each
+                                ' repeat of the first tag and is added at each occurrence of the last
+                                ' tag. Example: UserId, Name, Card, UserId, Name, Card gives two
+                                ' users. Every record must begin with the same tag and end with the
+                                ' same tag; a record missing the last tag is not added.
+                                Dim lastIndex As String = parsedList(0)
+                                Dim lastValue As String = parsedList(listCount - 1)
+
+                                Dim tmpUser As GalneNiaUser
+                                For indx As Integer = 0 To listCount - 1
+                                    If (lastIndex = parsedList(indx)) Then
+                                        tmpUser = New GalneNiaUser
+                                    End If
+
+                                    Dim prInf As PropertyInfo = tmpUser.GetType().GetProperty(parsedList(indx))
+                                    Try
+                                        prInf.SetValue(tmpUser, Convert.ChangeType(valuesList(indx), prInf.PropertyType), Nothing)
+                                    Catch ex As Exception
+
+                                    End Try
+                                    If lastValue = parsedList(indx) Then
+                                        ' Appends to the caller's list without clearing it, so
+                                        ' userList must be an existing list.
+                                        userList.Add(tmpUser)
+                                        pageCount += 1
+                                    End If
+                                Next
+                            Else
+                                ' NORECODRFOUND is reported only when the caller's list is empty too.
+                                If userList.Count = 0 Then
+                                    err.errType = GalneNiaErrorClass.ErrorType.NORECODRFOUND
+                                    err.msg = "No Data received"
+                                End If
+                            End If
+                        ElseIf ret = 1 Then
+                            getError(err, recString)
+                        ElseIf ret = -1 Then
+                            err.errType = GalneNiaErrorClass.ErrorType.UNKNOWNEROR
+                            err.msg = "TimeOut Error"
+                        ElseIf ret = -99 Then
+                            err.errType = GalneNiaErrorClass.ErrorType.ACCESS_DENIED
+                            err.msg = "Please set correct password."
+                        End If
+                    Else
+                        err.errType = GalneNiaErrorClass.ErrorType.UNKNOWNEROR
+                        err.msg = "Encoding Error"
+                    End If
+                    offset += limit
+                Loop While ret = 0 And pageCount = limit
             Catch ex As Exception
                 err.errType = GalneNiaErrorClass.ErrorType.UNKNOWNEROR
                 err.msg = "Error"

@@ -17,6 +17,7 @@ Public Class ConnectionTests
             Dim count As Integer
             t.Client.SetCommunicationPassword("1111")
             Assert.Equal(GalneNiaErrorClass.ErrorType.ACCESS_DENIED, t.Client.getUsersCount(count).errType)
+            Assert.Equal(GalneNiaErrorClass.ErrorType.ACCESS_DENIED, t.Client.getUsersList(New List(Of GalneNiaUser)).errType)
             t.Client.SetCommunicationPassword("4321")
             TerminalFixture.Ok(t.Client.getUsersCount(count))
         End Using

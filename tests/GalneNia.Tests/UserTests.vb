@@ -15,9 +15,12 @@ Public Class UserTests
 
             Dim list As New List(Of GalneNiaUser)
             TerminalFixture.Ok(t.Client.getUsersList(list))
-            Assert.Equal({"1", "2", "3", "4", "5"}, list.Select(Function(u) u.UserId))
+            Assert.Equal(Enumerable.Range(1, 12).Select(Function(i) CStr(i)), list.Select(Function(u) u.UserId))
             Assert.Equal("User 1", list(0).UserName)
             Assert.False(String.IsNullOrEmpty(list(0).TimeStamp))
+            Dim groupList As New List(Of GalneNiaUser)
+            TerminalFixture.Ok(t.Client.getUsersList(groupList, 1))
+            Assert.Equal(9, groupList.Count)
         End Using
     End Sub
 
