@@ -50,7 +50,7 @@ Partial Public Class GalneNiaDemo
 
     'triggers
     Public Sub PunchTriggerMethod(ByVal sender As Object, ByVal message As String)
-        printMessage("server Message: UserId -: " + message)
+        BeginInvoke(New Action(Of String)(AddressOf printMessage), "server Message: UserId -: " + message)
     End Sub
 
     ' data grid views

@@ -198,7 +198,7 @@ Partial Public Class GalneNiaDemo
 
             ' Sent as the combo box position; -1 if nothing is selected.
             webserversettings.FpAuthMode = Me.web_ComboBoxFpAuth.SelectedIndex
-            webserversettings.CacheUsers = Convert.ToInt32(web_CheckedBxEnable.Checked)
+            webserversettings.CacheUsers = Convert.ToInt32(web_CheckedCacheUsers.Checked)
             printTime("SetWebSettings Start")
             Dim err As GalneNiaErrorClass = Client.setWebserverSettings(webserversettings)
 
@@ -443,6 +443,7 @@ Partial Public Class GalneNiaDemo
         ' Strips every space from the card number as it is typed or pasted. Writing back text that
         ' has no spaces removes nothing further, so the change handler does not keep looping.
         ur_TextBoxCard.Text = ur_TextBoxCard.Text.Replace(" ", "")
+        ur_TextBoxCard.SelectionStart = ur_TextBoxCard.Text.Length
     End Sub
 
 
@@ -532,8 +533,8 @@ Partial Public Class GalneNiaDemo
         For i = 1 To 99
             Dim rbUser As New GalneNiaUser
             rbUser.UserId = CStr(i)
-            rbUser.AccessLevel = "Card/Finger/Face"
-            rbUser.AuthMode = "U"
+            rbUser.AccessLevel = "U"
+            rbUser.AuthMode = "Card/Finger/Face"
             rbUser.Card = ""
             rbUser.ExpiryDate = "4000-01-01"
             rbUser.Face = ""

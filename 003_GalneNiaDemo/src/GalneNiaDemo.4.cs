@@ -65,7 +65,7 @@ namespace GalneNiaDemo
 
 		public void PunchTriggerMethod(object sender, string message)
 		{
-			printMessage("server Message: UserId -: " + message);
+			BeginInvoke(new Action<string>(printMessage), "server Message: UserId -: " + message);
 		}
 
 		private void loadTable<T>(List<T> list)
@@ -440,8 +440,8 @@ namespace GalneNiaDemo
 			{
 				GalneNiaUser rbUser = new GalneNiaUser();
 				rbUser.UserId = Convert.ToString(i);
-				rbUser.AccessLevel = "Card/Finger/Face";
-				rbUser.AuthMode = "U";
+				rbUser.AccessLevel = "U";
+				rbUser.AuthMode = "Card/Finger/Face";
 				rbUser.Card = "";
 				rbUser.ExpiryDate = "4000-01-01";
 				rbUser.Face = "";
@@ -457,6 +457,7 @@ namespace GalneNiaDemo
 		private void ur_TextBoxCard_TextChanged(object sender, EventArgs e)
 		{
 			ur_TextBoxCard.Text = ur_TextBoxCard.Text.Replace(" ", "");
+			ur_TextBoxCard.SelectionStart = ur_TextBoxCard.Text.Length;
 		}
 
 		private void ButtonGetGroups_Click(object sender, EventArgs e)
@@ -788,7 +789,7 @@ namespace GalneNiaDemo
 				int proxyPort;
 				settings.ProxyPort = int.TryParse(web_TextBoxProxyPort.Text, out proxyPort) ? proxyPort : 0;
 				settings.FpAuthMode = web_ComboBoxFpAuth.SelectedIndex;
-				settings.CacheUsers = Convert.ToInt32(web_CheckedBxEnable.Checked);
+				settings.CacheUsers = Convert.ToInt32(web_CheckedCacheUsers.Checked);
 				printTime("SetWebSettings Start");
 				GalneNiaErrorClass err = Client.setWebserverSettings(settings);
 				printTime("SetWebSettings End");

@@ -21,12 +21,20 @@ Public Class ConnectionTests
         DemoHarness.Run(Sub(h)
                             h.Connect()
                             h.Click("ButtonGetUserList")
-                            h.Terminal.Punch("77")
+                            ' The status box scrolls before the punches arrive; they are shown by the
+                            ' form's own thread, so not while that thread is busy.
+                            h.Ctl(Of RichTextBox)("RichTextBoxStatus").AppendText(String.Join(vbLf, Enumerable.Range(1, 60)) & vbLf)
+                            For Each id In {"77", "78", "79"}
+                                h.Terminal.Punch(id)
+                            Next
+                            Threading.Thread.Sleep(1000)
+                            Assert.DoesNotContain("UserId -: 77", h.Status)
                             Dim until As DateTime = DateTime.Now.AddSeconds(5)
-                            While Not h.Status.Contains("UserId -: 77") AndAlso DateTime.Now < until
+                            While Not h.Status.Contains("UserId -: 79") AndAlso DateTime.Now < until
                                 Application.DoEvents()
                             End While
                             Assert.Contains("server Message: UserId -: 77", h.Status)
+                            Assert.Contains("server Message: UserId -: 79", h.Status)
                             h.Ctl(Of RichTextBox)("RichTextBoxStatus").ContextMenuStrip.Items("ClearToolStripMenuItem").PerformClick()
                             Assert.Equal("", h.Status)
                         End Sub)

@@ -32,10 +32,14 @@ Public Class DeviceTabTests
                             Assert.Equal("255.255.0.0", h.Cell(0, "Mask"))
 
                             h.SetText("web_TextBoxServerAdd", "http://server/post")
+                            h.Ctl(Of CheckBox)("web_CheckedCacheUsers").Checked = True
                             Assert.Equal("Done: Success", h.Click("web_ButtonSetWeb"))
                             h.SetText("web_TextBoxServerAdd", "")
+                            h.Ctl(Of CheckBox)("web_CheckedCacheUsers").Checked = False
                             Assert.Equal("Done: Success", h.Click("web_ButtonGetWeb"))
                             Assert.Equal("http://server/post", h.Ctl(Of TextBox)("web_TextBoxServerAdd").Text)
+                            Assert.True(h.Ctl(Of CheckBox)("web_CheckedCacheUsers").Checked)
+                            Assert.False(h.Ctl(Of CheckBox)("web_CheckedBxEnable").Checked)
 
                             Assert.Equal("Error: Enter APNname and AccessNo.", h.Click("gprs_ButtonSetGPRS"))
                             h.SetText("gprs_TextBoxAPNname", "apn")

@@ -9,7 +9,10 @@ Public Class UserTabTests
                             h.SetText("ur_TextBoxGId", "x")
                             Assert.Equal("Error: Group Id should be integer type", h.Click("ButtonAddUser"))
                             h.SetText("ur_TextBoxGId", "1")
-                            h.SetText("ur_TextBoxCard", "12 34")
+                            ' Typed a character at a time at the cursor.
+                            For Each c As Char In "12 34"
+                                h.Ctl(Of TextBox)("ur_TextBoxCard").SelectedText = c
+                            Next
                             Assert.Equal("1234", h.Ctl(Of TextBox)("ur_TextBoxCard").Text)
                             Assert.Equal("Done: Success", h.Click("ButtonAddUser"))
 
@@ -33,7 +36,9 @@ Public Class UserTabTests
                             h.Connect()
                             Assert.Equal("Done: Success", h.Click("btnUploadUsers"))
                             h.Click("ButtonGetUserList")
-                            Assert.Equal({"1", "2", "3", "4", "5"}, Enumerable.Range(0, 5).Select(Function(i) h.Cell(i, "UserId")))
+                            Assert.Equal(Enumerable.Range(1, 99).Select(Function(i) CStr(i)), h.Grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("UserId").Value)))
+                            Assert.Equal("U", h.Cell(0, "AccessLevel"))
+                            Assert.Equal("Card/Finger/Face", h.Cell(0, "AuthMode"))
                             Assert.Equal("Done: Success", h.Click("ButtonClearUsers"))
                             Assert.Equal("Error: No Data received", h.Click("ButtonGetUserList"))
                         End Sub)

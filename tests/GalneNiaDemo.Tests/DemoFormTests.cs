@@ -34,13 +34,22 @@ namespace GalneNiaDemo.Tests
 			{
 				h.Connect();
 				h.Click("ButtonGetUserList");
-				h.Terminal.Punch("77");
+				// The status box scrolls before the punches arrive; they are shown by the
+				// form's own thread, so not while that thread is busy.
+				h.Ctl<RichTextBox>("RichTextBoxStatus").AppendText(string.Join("\n", Enumerable.Range(1, 60)) + "\n");
+				foreach (string id in new[] { "77", "78", "79" })
+				{
+					h.Terminal.Punch(id);
+				}
+				System.Threading.Thread.Sleep(1000);
+				Assert.DoesNotContain("UserId -: 77", h.Status);
 				DateTime until = DateTime.Now.AddSeconds(5);
-				while (!h.Status.Contains("UserId -: 77") && DateTime.Now < until)
+				while (!h.Status.Contains("UserId -: 79") && DateTime.Now < until)
 				{
 					Application.DoEvents();
 				}
 				Assert.Contains("server Message: UserId -: 77", h.Status);
+				Assert.Contains("server Message: UserId -: 79", h.Status);
 				h.Ctl<RichTextBox>("RichTextBoxStatus").ContextMenuStrip.Items["ClearToolStripMenuItem"].PerformClick();
 				Assert.Equal("", h.Status);
 			});
@@ -58,7 +67,11 @@ namespace GalneNiaDemo.Tests
 				h.SetText("ur_TextBoxGId", "x");
 				Assert.Equal("Error: Group Id should be integer type", h.Click("ButtonAddUser"));
 				h.SetText("ur_TextBoxGId", "1");
-				h.SetText("ur_TextBoxCard", "12 34");
+				// Typed a character at a time at the cursor.
+				foreach (char c in "12 34")
+				{
+					h.Ctl<TextBox>("ur_TextBoxCard").SelectedText = c.ToString();
+				}
 				Assert.Equal("1234", h.Ctl<TextBox>("ur_TextBoxCard").Text);
 				Assert.Equal("Done: Success", h.Click("ButtonAddUser"));
 				Assert.Equal("Done: Success", h.Click("ButtonGetUserList"));
@@ -82,7 +95,9 @@ namespace GalneNiaDemo.Tests
 				Assert.Equal("Done: Success", h.Click("ButtonGetUserCount"));
 				Assert.Contains("User count = 99", h.Status);
 				h.Click("ButtonGetUserList");
-				Assert.Equal(new[] { "1", "2", "3", "4", "5" }, Enumerable.Range(0, 5).Select(i => h.Cell(i, "UserId")));
+				Assert.Equal(Enumerable.Range(1, 99).Select(i => i.ToString()), h.Ctl<DataGridView>("DataGridView").Rows.Cast<DataGridViewRow>().Where(r => !r.IsNewRow).Select(r => (string)r.Cells["UserId"].Value));
+				Assert.Equal("U", h.Cell(0, "AccessLevel"));
+				Assert.Equal("Card/Finger/Face", h.Cell(0, "AuthMode"));
 				h.SetText("ur_TextBoxUserId", "500");
 				h.SetText("ur_TextBoxUserName", "Boss");
 				h.SetText("ur_TextBoxGId", "0");
@@ -208,10 +223,14 @@ namespace GalneNiaDemo.Tests
 				Assert.Equal("255.255.0.0", h.Cell(0, "Mask"));
 
 				h.SetText("web_TextBoxServerAdd", "http://server/post");
+				h.Ctl<CheckBox>("web_CheckedCacheUsers").Checked = true;
 				Assert.Equal("Done: Success", h.Click("web_ButtonSetWeb"));
 				h.SetText("web_TextBoxServerAdd", "");
+				h.Ctl<CheckBox>("web_CheckedCacheUsers").Checked = false;
 				Assert.Equal("Done: Success", h.Click("web_ButtonGetWeb"));
 				Assert.Equal("http://server/post", h.Ctl<TextBox>("web_TextBoxServerAdd").Text);
+				Assert.True(h.Ctl<CheckBox>("web_CheckedCacheUsers").Checked);
+				Assert.False(h.Ctl<CheckBox>("web_CheckedBxEnable").Checked);
 
 				Assert.Equal("Error: Enter APNname and AccessNo.", h.Click("gprs_ButtonSetGPRS"));
 				h.SetText("gprs_TextBoxAPNname", "apn");
