@@ -456,8 +456,15 @@ Partial Public Class GalneNiaDemo
 
     Private Sub ButtonDeleteGroup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDeleteGroup.Click
         If gr_TextBoxGId.TextLength > 0 Then
+            Dim gId As Integer
+            Try
+                gId = Convert.ToInt32(gr_TextBoxGId.Text)
+            Catch ex As Exception
+                MessageBox.Show("Group Id should be integer type", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return
+            End Try
             printTime("DeleteGroup Start")
-            Dim err As GalneNiaErrorClass = Client.deleteGroup(CInt(gr_TextBoxGId.Text))
+            Dim err As GalneNiaErrorClass = Client.deleteGroup(gId)
             printTime("DeleteGroup End")
             checkError(err)
             printMessage("")

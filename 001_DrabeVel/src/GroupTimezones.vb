@@ -131,9 +131,12 @@ Public Class GroupTimezones
 
         m_GroupTimezonesList.Clear()
 
-        ' The grid builds one object per column, so every save sends seven entries.
+        ' The grid builds one object per column, so every save sends seven entries, each under this
+        ' group and its column's day, also for a day the device did not return.
         For i As Integer = 0 To DGVTimezones.Columns.Count - 1
             Dim obj As New GalneNiaGroupTimezones
+            obj.GroupId = m_groupId
+            obj.Day = CInt(DGVTimezones.Columns(i).Name)
             For j As Integer = 0 To DGVTimezones.Rows.Count - 1
                 Dim pinfo As System.Reflection.PropertyInfo = obj.GetType().GetProperty(DGVTimezones.Rows(j).HeaderCell.Value.ToString)
                 Try
@@ -172,6 +175,7 @@ Public Class GroupTimezones
                     cell.Value = frm.selectedTime.ToString("HH:mm")
                 Next
             End If
+            frm.Dispose()
         End If
 
     End Sub

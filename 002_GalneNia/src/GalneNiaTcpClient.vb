@@ -47,6 +47,10 @@ Public Class GalneNiaTcpClient
     ''' </summary>
     Private m_recvComplete As Boolean
     ''' <summary>
+    ''' Bytes of a frame header that the last read ended with, kept at the start of dataBuffer.
+    ''' </summary>
+    Private m_headerBytes As Integer
+    ''' <summary>
     ''' Reply code of the last completed frame that was neither a punch nor a capture frame.
     ''' </summary>
     Private rsp_cmd As Short = 0
@@ -94,13 +98,13 @@ Public Class GalneNiaTcpClient
             If m_clientSocket Is Nothing Then
                 Exit Sub
             End If
-            Array.Clear(dataBuffer, 0, dataBuffer.Length)
-            ' A SocketException raised when posting the read is swallowed and leaves no read
-            ' pending, so no replies, punches or captures are received after it.
-            m_result = m_clientSocket.BeginReceive(dataBuffer, 0, dataBuffer.Length, _
+            Array.Clear(dataBuffer, m_headerBytes, dataBuffer.Length - m_headerBytes)
+            ' A SocketException raised when posting the read leaves no read pending, so the link
+            ' is marked as down and later calls report CONNECTION_ERROR.
+            m_result = m_clientSocket.BeginReceive(dataBuffer, m_headerBytes, dataBuffer.Length - m_headerBytes, _
                                                SocketFlags.None, m_pfnCallBack, m_clientSocket)
         Catch se As SocketException
-
+            ServerStatus = False
         End Try
     End Sub
     ''' <summary>
@@ -123,16 +127,25 @@ Public Class GalneNiaTcpClient
                         ServerStatus = False
                         Exit Sub
                     End If
+                    ' A header kept from the last read counts with this read's bytes.
+                    bytes += m_headerBytes
+                    m_headerBytes = 0
                     cnt = 0
                     While Not stopLoop
                         stopLoop = True
                         If m_recvComplete Then
+                            ' A header cut off by the end of this read is moved to the start of
+                            ' dataBuffer, and the next read is appended behind it.
+                            If bytes < Header Then
+                                Array.Copy(dataBuffer, cnt, dataBuffer, 0, bytes)
+                                m_headerBytes = bytes
+                                Exit While
+                            End If
                             Totalbytes = {}
 
                             ' A new frame starts here: 2 bytes of command code, then a 4-byte
                             ' payload length, both read by BitConverter in machine byte order,
-                            ' then the payload. The header is read at offset cnt of this read
-                            ' only, so all 6 header bytes must arrive within the same receive.
+                            ' then the payload.
                             recvCmd = BitConverter.ToInt16(dataBuffer, cnt)
                             cnt = cnt + 2
 
@@ -549,8 +562,10 @@ Public Class GalneNiaTcpClient
     Private Sub processCaptureFingerprintData(ByVal cmd As Short, ByVal receivedData As String)
         ' For 641 the fingerprint fields are mapped by name onto GalneNiaCaptureFp. For 642 the
         ' payload is an error record, and the callback receives an empty GalneNiaCaptureFp
-        ' together with that error.
-        If Not objCaptureFpDelegate Is Nothing Then
+        ' together with that error. The delegate is read once, because OnCaptureFpInfoReceived
+        ' may clear the field on another thread meanwhile.
+        Dim captureFpDelegate As CaptureFpResponse = objCaptureFpDelegate
+        If Not captureFpDelegate Is Nothing Then
             Dim err As New GalneNiaErrorClass
             err.errType = GalneNiaErrorClass.ErrorType.SUCCESS
             err.msg = "Success"
@@ -583,7 +598,7 @@ Public Class GalneNiaTcpClient
             ' The callback runs on a thread-pool thread. Once an invocation completes,
             ' OnCaptureFpInfoReceived clears objCaptureFpDelegate, and later capture frames are
             ' dropped until StartCapture registers a delegate again.
-            objCaptureFpDelegate.BeginInvoke(fpInfo, err, captureFpRspCallBack, objCaptureFpDelegate)
+            captureFpDelegate.BeginInvoke(fpInfo, err, captureFpRspCallBack, captureFpDelegate)
         End If
     End Sub
 
@@ -602,7 +617,6 @@ Public Class GalneNiaTcpClient
         Try
             ' IPv4 TCP only. IpValue must be a literal address, because only IPAddress.Parse is
             ' used; a host name fails the parse and returns INPUTERROR.
-            m_clientSocket = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
             Dim hostAddress As IPAddress
             Try
                 hostAddress = IPAddress.Parse(IpValue)
@@ -611,6 +625,7 @@ Public Class GalneNiaTcpClient
                 err.msg = ex.Message
                 Return err
             End Try
+            m_clientSocket = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
             Dim iPortValue As Integer = Port
             Dim hostEndPoint As New IPEndPoint(hostAddress, iPortValue)
 
@@ -636,8 +651,9 @@ Public Class GalneNiaTcpClient
             ' Only a connected socket starts receiving and sets ServerStatus. Otherwise the
             ' CONNECTION_ERROR set at the top is returned.
             If m_clientSocket.Connected Then
-                WaitForData()
                 ServerStatus = True
+                m_headerBytes = 0
+                WaitForData()
                 err.errType = GalneNiaErrorClass.ErrorType.SUCCESS
                 err.msg = "Connected"
             End If
@@ -659,10 +675,13 @@ Public Class GalneNiaTcpClient
         err.errType = GalneNiaErrorClass.ErrorType.SUCCESS
         err.msg = "Disconnected"
 
-        ' Always returns SUCCESS, even when shutting down or closing the socket throws.
+        ' Always returns SUCCESS. A link the peer has already closed or reset is still closed here.
         Try
             If Not m_clientSocket Is Nothing Then
-                m_clientSocket.Disconnect(False)
+                Try
+                    m_clientSocket.Disconnect(False)
+                Catch se As SocketException
+                End Try
                 m_clientSocket.Close()
                 m_clientSocket = Nothing
 
@@ -1902,95 +1921,98 @@ Public Class GalneNiaTcpClient
             Try
                 Dim parsedList As New List(Of String)
                 Dim valuesList As New List(Of String)
-                ' One request for up to 500 records starting at fromDateTime. toDateTime is sent
-                ' as an empty value and is applied on this side instead.
+                ' Requests of up to 500 records, each after the newest TDate of the one before,
+                ' until a reply brings fewer in range. toDateTime is sent as an empty value and is
+                ' applied on this side instead.
                 Dim limit As Integer = 500
                 Dim startDT As DateTime = fromDateTime
                 Dim tmpList As List(Of GalneNiaTransaction) = New List(Of GalneNiaTransaction)()
-                tmpList.Clear()
-                parsedList.Clear()
-                valuesList.Clear()
-                parsedList.Add("fromDateTime")
-                valuesList.Add(startDT.ToString("yyyy-MM-dd HH:mm:ss.fff"))
-                parsedList.Add("toDateTime")
-                valuesList.Add("")
-                parsedList.Add("limit")
-                valuesList.Add(Convert.ToString(limit))
-                parsedList.Add("PhotoLog")
-                valuesList.Add(PhotoLog)
+                Do
+                    tmpList.Clear()
+                    parsedList.Clear()
+                    valuesList.Clear()
+                    parsedList.Add("fromDateTime")
+                    valuesList.Add(startDT.ToString("yyyy-MM-dd HH:mm:ss.fff"))
+                    parsedList.Add("toDateTime")
+                    valuesList.Add("")
+                    parsedList.Add("limit")
+                    valuesList.Add(Convert.ToString(limit))
+                    parsedList.Add("PhotoLog")
+                    valuesList.Add(PhotoLog)
 
-                Dim xmlString As String = ""
-                Dim recString As String = ""
-                If objXml.CreateXml(parsedList, valuesList, xmlString, True) = 0 Then
-                    ret = SendMessage(xmlString, recString, 61)
-                    If ret = 0 Then
-                        parsedList.Clear()
-                        valuesList.Clear()
-                        ret = objXml.ParseXml(parsedList, valuesList, recString, True)
-                        Dim listCount = parsedList.Count
-                        If ret = 0 And listCount > 0 Then
-                            Dim lastIndex As String = parsedList(0)
-                            Dim lastValue As String = parsedList(listCount - 1)
-                            Dim TempTransaction As GalneNiaTransaction
-                            For indx As Integer = 0 To listCount - 1
-                                If (lastIndex = parsedList(indx)) Then
-                                    TempTransaction = New GalneNiaTransaction
-                                End If
-                                Dim prInf As PropertyInfo = TempTransaction.GetType().GetProperty(parsedList(indx))
-                                Try
-                                    prInf.SetValue(TempTransaction, Convert.ChangeType(valuesList(indx), prInf.PropertyType), Nothing)
-                                Catch ex As Exception
-                                End Try
-                                If lastValue = parsedList(indx) Then
-                                    ' The scan stops at the first record dated after toDateTime.
-                                    ' That record and every record after it in the reply are
-                                    ' dropped, even those whose dates fall within range. A TDate
-                                    ' that DateTime.Parse rejects throws to the outer Catch, which
-                                    ' discards the whole batch because AddRange is never reached.
-                                    If DateTime.Parse(TempTransaction.TDate) > toDateTime Then
-                                        startDT = toDateTime
-                                        Exit For
-                                    Else
-                                        tmpList.Add(TempTransaction)
+                    Dim xmlString As String = ""
+                    Dim recString As String = ""
+                    If objXml.CreateXml(parsedList, valuesList, xmlString, True) = 0 Then
+                        ret = SendMessage(xmlString, recString, 61)
+                        If ret = 0 Then
+                            parsedList.Clear()
+                            valuesList.Clear()
+                            ret = objXml.ParseXml(parsedList, valuesList, recString, True)
+                            Dim listCount = parsedList.Count
+                            If ret = 0 And listCount > 0 Then
+                                Dim lastIndex As String = parsedList(0)
+                                Dim lastValue As String = parsedList(listCount - 1)
+                                Dim TempTransaction As GalneNiaTransaction
+                                For indx As Integer = 0 To listCount - 1
+                                    If (lastIndex = parsedList(indx)) Then
+                                        TempTransaction = New GalneNiaTransaction
                                     End If
-                                    If DateTime.Parse(TempTransaction.TDate) > startDT Then
-                                        startDT = DateTime.Parse(TempTransaction.TDate)
+                                    Dim prInf As PropertyInfo = TempTransaction.GetType().GetProperty(parsedList(indx))
+                                    Try
+                                        prInf.SetValue(TempTransaction, Convert.ChangeType(valuesList(indx), prInf.PropertyType), Nothing)
+                                    Catch ex As Exception
+                                    End Try
+                                    If lastValue = parsedList(indx) Then
+                                        ' The scan stops at the first record dated after toDateTime.
+                                        ' That record and every record after it in the reply are
+                                        ' dropped, even those whose dates fall within range. A TDate
+                                        ' that DateTime.Parse rejects throws to the outer Catch, which
+                                        ' discards the whole batch because AddRange is never reached.
+                                        If DateTime.Parse(TempTransaction.TDate) > toDateTime Then
+                                            startDT = toDateTime
+                                            Exit For
+                                        Else
+                                            tmpList.Add(TempTransaction)
+                                        End If
+                                        If DateTime.Parse(TempTransaction.TDate) > startDT Then
+                                            startDT = DateTime.Parse(TempTransaction.TDate)
+                                        End If
                                     End If
-                                End If
-                            Next
+                                Next
 
-                        Else
-                            If logList.Count = 0 Then
-                                err.errType = GalneNiaErrorClass.ErrorType.NORECODRFOUND
-                                err.msg = "No Data received"
+                            Else
+                                If logList.Count = 0 Then
+                                    err.errType = GalneNiaErrorClass.ErrorType.NORECODRFOUND
+                                    err.msg = "No Data received"
+                                End If
                             End If
+                        ElseIf ret = 1 Then
+                            ' A device error is reported only when the caller's list is empty.
+                            ' Otherwise the existing entries stand and SUCCESS is returned.
+                            If logList.Count = 0 Then
+                                getError(err, recString)
+                            End If
+                        ElseIf ret = -1 Then
+                            err.errType = GalneNiaErrorClass.ErrorType.UNKNOWNEROR
+                            err.msg = "TimeOut Error"
+                        ElseIf ret = -99 Then
+                            err.errType = GalneNiaErrorClass.ErrorType.ACCESS_DENIED
+                            err.msg = "Please set correct password."
                         End If
-                    ElseIf ret = 1 Then
-                        ' A device error is reported only when the caller's list is empty.
-                        ' Otherwise the existing entries stand and SUCCESS is returned.
-                        If logList.Count = 0 Then
-                            getError(err, recString)
-                        End If
-                    ElseIf ret = -1 Then
+                    Else
                         err.errType = GalneNiaErrorClass.ErrorType.UNKNOWNEROR
-                        err.msg = "TimeOut Error"
-                    ElseIf ret = -99 Then
-                        err.errType = GalneNiaErrorClass.ErrorType.ACCESS_DENIED
-                        err.msg = "Please set correct password."
+                        err.msg = "Encoding Error"
                     End If
-                Else
-                    err.errType = GalneNiaErrorClass.ErrorType.UNKNOWNEROR
-                    err.msg = "Encoding Error"
-                End If
-                ' Appends, keeping earlier contents, so logList must be an existing list.
-                logList.AddRange(tmpList)
+                    ' Appends, keeping earlier contents, so logList must be an existing list.
+                    logList.AddRange(tmpList)
 
-                If tmpList.Count = 0 Then
-                    If logList.Count = 0 AndAlso err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
-                        err.errType = GalneNiaErrorClass.ErrorType.NORECODRFOUND
-                        err.msg = "No Data received"
+                    If tmpList.Count = 0 Then
+                        If logList.Count = 0 AndAlso err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
+                            err.errType = GalneNiaErrorClass.ErrorType.NORECODRFOUND
+                            err.msg = "No Data received"
+                        End If
                     End If
-                End If
+                Loop While ret = 0 And tmpList.Count = limit And startDT < toDateTime
             Catch ex As Exception
                 err.errType = GalneNiaErrorClass.ErrorType.UNKNOWNEROR
                 err.msg = "Error"

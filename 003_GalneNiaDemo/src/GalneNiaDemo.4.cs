@@ -505,8 +505,18 @@ namespace GalneNiaDemo
 		{
 			if (gr_TextBoxGId.TextLength > 0)
 			{
+				int gId;
+				try
+				{
+					gId = Convert.ToInt32(gr_TextBoxGId.Text);
+				}
+				catch (Exception)
+				{
+					MessageBox.Show("Group Id should be integer type", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error);
+					return;
+				}
 				printTime("DeleteGroup Start");
-				GalneNiaErrorClass err = Client.deleteGroup(Convert.ToInt32(gr_TextBoxGId.Text));
+				GalneNiaErrorClass err = Client.deleteGroup(gId);
 				printTime("DeleteGroup End");
 				checkError(err);
 				printMessage("");

@@ -24,6 +24,17 @@ Public Class DeviceTests
             TerminalFixture.Ok(t.Client.clearTransactions())
             t.Client.getTransactionsCount(count)
             Assert.Equal(0, count)
+
+            ' More logs than one reply of 500 carries.
+            For i As Integer = 1 To 500
+                t.Terminal.Punch(i.ToString())
+            Next
+            TerminalFixture.Ok(t.Client.setDeviceDate(start.AddDays(1).ToString("yyyy-MM-dd")))
+            t.Terminal.Punch("501")
+            Dim all As New List(Of GalneNiaTransaction)
+            TerminalFixture.Ok(t.Client.getTransactionLogs(start, start.AddDays(2), all))
+            Assert.Equal(501, all.Count)
+            Assert.Equal("501", all(500).UserId)
         End Using
     End Sub
 

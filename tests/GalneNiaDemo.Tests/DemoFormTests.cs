@@ -163,6 +163,9 @@ namespace GalneNiaDemo.Tests
 				Assert.Equal("08:30", inTime);
 				Assert.Equal("00:00", outTime);
 
+				h.SetText("gr_TextBoxGId", "x");
+				Assert.Equal("Error: Group Id should be integer type", h.Click("ButtonDeleteGroup"));
+				h.SetText("gr_TextBoxGId", "2");
 				Assert.Equal("Done: Success", h.Click("ButtonDeleteGroup"));
 				Assert.Equal("Error: No Data received", h.Click("ButtonGetGroups"));
 			});
