@@ -51,25 +51,25 @@ Public Class ConnectionTests
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
         Dim terminal As New Threading.Thread(Sub()
-                                       Using peer As TcpClient = listener.AcceptTcpClient()
-                                           Dim stream As NetworkStream = peer.GetStream()
-                                           Dim request(65535) As Byte
-                                           Dim got As Integer = 0
-                                           Do
-                                               got += stream.Read(request, got, request.Length - got)
-                                           Loop While got < 6 OrElse got < 6 + BitConverter.ToInt32(request, 2)
-                                           Dim frames As New List(Of Byte)
-                                           frames.AddRange(BitConverter.GetBytes(300S))
-                                           frames.AddRange(BitConverter.GetBytes(2))
-                                           frames.AddRange(Text.Encoding.ASCII.GetBytes("43"))
-                                           frames.AddRange(BitConverter.GetBytes(177S))
-                                           frames.AddRange(BitConverter.GetBytes(0))
-                                           stream.Write(frames.ToArray(), 0, frames.Count - 3)
-                                           Threading.Thread.Sleep(300)
-                                           stream.Write(frames.ToArray(), frames.Count - 3, 3)
-                                           stream.Read(request, 0, 1)
-                                       End Using
-                                   End Sub)
+                                                 Using peer As TcpClient = listener.AcceptTcpClient()
+                                                     Dim stream As NetworkStream = peer.GetStream()
+                                                     Dim request(65535) As Byte
+                                                     Dim got As Integer = 0
+                                                     Do
+                                                         got += stream.Read(request, got, request.Length - got)
+                                                     Loop While got < 6 OrElse got < 6 + BitConverter.ToInt32(request, 2)
+                                                     Dim frames As New List(Of Byte)
+                                                     frames.AddRange(BitConverter.GetBytes(300S))
+                                                     frames.AddRange(BitConverter.GetBytes(2))
+                                                     frames.AddRange(Text.Encoding.ASCII.GetBytes("43"))
+                                                     frames.AddRange(BitConverter.GetBytes(177S))
+                                                     frames.AddRange(BitConverter.GetBytes(0))
+                                                     stream.Write(frames.ToArray(), 0, frames.Count - 3)
+                                                     Threading.Thread.Sleep(300)
+                                                     stream.Write(frames.ToArray(), frames.Count - 3, 3)
+                                                     stream.Read(request, 0, 1)
+                                                 End Using
+                                             End Sub)
         terminal.Start()
         Dim client As New GalneNiaTcpClient()
         Dim split As String = Nothing
