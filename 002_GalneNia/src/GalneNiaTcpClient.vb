@@ -348,6 +348,12 @@ Public Class GalneNiaTcpClient
             Else
                 socketTimer.Interval = sendTimeOut
             End If
+            ' The timer starts before the bytes go out, so a quick reply stops it only after
+            ' Start has returned; System.Timers.Timer must not be started and stopped from two
+            ' threads at once.
+            If isBlocking Then
+                socketTimer.Start()
+            End If
             m_clientSocket.Send(totalSend)
             ' A non-blocking send reports 0 as soon as the bytes are written. The timer is not
             ' started, and the device's reply, if any, is later handled by OnDataReceived like any
@@ -355,7 +361,6 @@ Public Class GalneNiaTcpClient
             If Not isBlocking Then
                 Return 0
             End If
-            socketTimer.Start()
             ' Spins until CheckData becomes 1. Only OnDataReceived (a reply or a receive error)
             ' and OnTimeout set it.
             While CheckData = 0
