@@ -40,7 +40,6 @@ Public Class GalneNiaTcpClient
     ''' 0 while SendMessage waits. Set to 1 by a reply, a receive error, or the response timeout.
     ''' </summary>
     Private CheckData As Integer = 0
-    Private m_completed As Boolean
     Private m_timeout As Boolean
     ''' <summary>
     ''' True when the next received byte starts a frame header.
@@ -161,7 +160,7 @@ Public Class GalneNiaTcpClient
                             ' From here on, bytes counts the payload bytes left in this read after
                             ' the 6-byte header. Example: a 500-byte read whose header announces
                             ' 200 leaves bytes = 494 and cnt = 6.
-                            bytes = bytes - 6
+                            bytes = bytes - Header
                             ' Until this frame is complete, later reads are appended as payload
                             ' and are not searched for a header.
                             m_recvComplete = False
@@ -332,7 +331,7 @@ Public Class GalneNiaTcpClient
         Dim totalSend(Header + dataToSend.Length - 1) As Byte
         Array.Copy(cmdbytes, 0, totalSend, 0, cmdbytes.Length)
         Array.Copy(sendLen, 0, totalSend, 2, sendLen.Length)
-        Array.Copy(dataToSend, 0, totalSend, 6, dataToSend.Length)
+        Array.Copy(dataToSend, 0, totalSend, Header, dataToSend.Length)
         ' These fields are shared by every call on this client and are reset here for the new
         ' request, so only one request may be outstanding per instance.
         DataRec = ""
@@ -366,7 +365,6 @@ Public Class GalneNiaTcpClient
             While CheckData = 0
                 Console.Write("")
             End While
-            Dim ret1 As Integer = 0
             ' m_timeout is set only by OnTimeout, and only when no reply had set CheckData first.
             If m_timeout Then
                 Output = ""
@@ -631,8 +629,7 @@ Public Class GalneNiaTcpClient
                 Return err
             End Try
             m_clientSocket = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
-            Dim iPortValue As Integer = Port
-            Dim hostEndPoint As New IPEndPoint(hostAddress, iPortValue)
+            Dim hostEndPoint As New IPEndPoint(hostAddress, Port)
 
 
             Try
@@ -834,7 +831,6 @@ Public Class GalneNiaTcpClient
         Dim limit As Integer = 5
         Dim offset As Integer = 0
         Dim pageCount As Integer = 0
-        Dim asyncCount As Short = 617
         Dim ret As Integer = 0
         If ServerStatus Then
             Try
@@ -857,7 +853,7 @@ Public Class GalneNiaTcpClient
                     Dim recString As String = ""
                     Dim xmlString As String = ""
                     If objXml.CreateXml(parsedList, valuesList, xmlString, True) = 0 Then
-                        ret = SendMessage(xmlString, recString, asyncCount)
+                        ret = SendMessage(xmlString, recString, 617)
                         If ret = 0 Then
                             parsedList.Clear()
                             valuesList.Clear()
@@ -869,12 +865,12 @@ Public Class GalneNiaTcpClient
                                 ' tag. Example: UserId, Name, Card, UserId, Name, Card gives two
                                 ' users. Every record must begin with the same tag and end with the
                                 ' same tag; a record missing the last tag is not added.
-                                Dim lastIndex As String = parsedList(0)
-                                Dim lastValue As String = parsedList(listCount - 1)
+                                Dim firstTag As String = parsedList(0)
+                                Dim lastTag As String = parsedList(listCount - 1)
 
                                 Dim tmpUser As GalneNiaUser
                                 For indx As Integer = 0 To listCount - 1
-                                    If (lastIndex = parsedList(indx)) Then
+                                    If (firstTag = parsedList(indx)) Then
                                         tmpUser = New GalneNiaUser
                                     End If
 
@@ -884,7 +880,7 @@ Public Class GalneNiaTcpClient
                                     Catch ex As Exception
 
                                     End Try
-                                    If lastValue = parsedList(indx) Then
+                                    If lastTag = parsedList(indx) Then
                                         ' Appends to the caller's list without clearing it, so
                                         ' userList must be an existing list.
                                         userList.Add(tmpUser)
@@ -1059,7 +1055,6 @@ Public Class GalneNiaTcpClient
                 valuesList.Add(userId)
                 Dim xmlString As String = ""
                 Dim recString As String = ""
-                Dim lastIndex As Integer = 0
 
                 If objXml.CreateXml(parsedList, valuesList, xmlString, True) = 0 Then
                     ' No reply body is read. SUCCESS means the device answered with the reply code
@@ -1109,7 +1104,6 @@ Public Class GalneNiaTcpClient
                 valuesList.Add("Clear")
                 Dim xmlString As String = ""
                 Dim recString As String = ""
-                Dim lastIndex As Integer = 0
                 If objXml.CreateXml(parsedList, valuesList, xmlString, True) = 0 Then
                     ' Only a matching reply code is checked; its body is not read.
                     ret = SendMessage(xmlString, recString, 629)
@@ -1157,7 +1151,6 @@ Public Class GalneNiaTcpClient
                 valuesList.Add("Clear")
                 Dim xmlString As String = ""
                 Dim recString As String = ""
-                Dim lastIndex As Integer = 0
                 If objXml.CreateXml(parsedList, valuesList, xmlString, True) = 0 Then
                     ' Same payload as clearUsers. Only the command code (658 instead of 629)
                     ' selects this operation.
@@ -1364,22 +1357,22 @@ Public Class GalneNiaTcpClient
                             ' Same record grouping as getUsersList: a new group starts at each
                             ' repeat of the first tag and is added at each occurrence of the last
                             ' tag. Groups are appended to the caller's list.
-                            Dim lastIndex As String = parsedList(0)
-                            Dim lastValue As String = parsedList(listCount - 1)
+                            Dim firstTag As String = parsedList(0)
+                            Dim lastTag As String = parsedList(listCount - 1)
 
-                            Dim tmpUser As GalneNiaGroup
+                            Dim tmpGroup As GalneNiaGroup
                             For indx As Integer = 0 To listCount - 1
-                                If (lastIndex = parsedList(indx)) Then
-                                    tmpUser = New GalneNiaGroup
+                                If (firstTag = parsedList(indx)) Then
+                                    tmpGroup = New GalneNiaGroup
                                 End If
-                                Dim prInf As PropertyInfo = tmpUser.GetType().GetProperty(parsedList(indx))
+                                Dim prInf As PropertyInfo = tmpGroup.GetType().GetProperty(parsedList(indx))
                                 Try
-                                    prInf.SetValue(tmpUser, Convert.ChangeType(valuesList(indx), prInf.PropertyType), Nothing)
+                                    prInf.SetValue(tmpGroup, Convert.ChangeType(valuesList(indx), prInf.PropertyType), Nothing)
                                 Catch ex As Exception
 
                                 End Try
-                                If lastValue = parsedList(indx) Then
-                                    groupList.Add(tmpUser)
+                                If lastTag = parsedList(indx) Then
+                                    groupList.Add(tmpGroup)
                                 End If
                             Next
                         Else
@@ -1533,7 +1526,6 @@ Public Class GalneNiaTcpClient
                 valuesList.Add(Convert.ToString(gId))
                 Dim xmlString As String = ""
                 Dim recString As String = ""
-                Dim lastIndex As Integer = 0
                 If objXml.CreateXml(parsedList, valuesList, xmlString, True) = 0 Then
                     ret = SendMessage(xmlString, recString, 77)
                     If ret = 0 Then
@@ -1596,14 +1588,14 @@ Public Class GalneNiaTcpClient
                         ret = objXml.ParseXml(parsedList, valuesList, recString, True)
                         Dim listCount = parsedList.Count
                         If ret = 0 And listCount > 0 Then
-                            Dim lastIndex As String = parsedList(0)
-                            Dim lastValue As String = parsedList(listCount - 1)
+                            Dim firstTag As String = parsedList(0)
+                            Dim lastTag As String = parsedList(listCount - 1)
 
                             Dim tempgroupTimezones As GalneNiaGroupTimezones
                             ' Same record grouping as getUsersList, appended to the caller's list.
                             ' groupTimezonesList must be an existing list.
                             For indx As Integer = 0 To listCount - 1
-                                If (lastIndex = parsedList(indx)) Then
+                                If (firstTag = parsedList(indx)) Then
                                     tempgroupTimezones = New GalneNiaGroupTimezones
                                 End If
                                 Dim prInf As PropertyInfo = tempgroupTimezones.GetType().GetProperty(parsedList(indx))
@@ -1612,7 +1604,7 @@ Public Class GalneNiaTcpClient
                                 Catch ex As Exception
 
                                 End Try
-                                If lastValue = parsedList(indx) Then
+                                If lastTag = parsedList(indx) Then
                                     groupTimezonesList.Add(tempgroupTimezones)
                                 End If
                             Next
@@ -1722,22 +1714,22 @@ Public Class GalneNiaTcpClient
                         Dim listCount = parsedList.Count
                         If ret = 0 And listCount > 0 Then
                             ' Same record grouping as getUsersList, appended to funList.
-                            Dim lastIndex As String = parsedList(0)
-                            Dim lastValue As String = parsedList(listCount - 1)
+                            Dim firstTag As String = parsedList(0)
+                            Dim lastTag As String = parsedList(listCount - 1)
 
-                            Dim tmpUser As GalneNiaFunction
+                            Dim tmpFunction As GalneNiaFunction
                             For indx As Integer = 0 To listCount - 1
-                                If (lastIndex = parsedList(indx)) Then
-                                    tmpUser = New GalneNiaFunction
+                                If (firstTag = parsedList(indx)) Then
+                                    tmpFunction = New GalneNiaFunction
                                 End If
-                                Dim prInf As PropertyInfo = tmpUser.GetType().GetProperty(parsedList(indx))
+                                Dim prInf As PropertyInfo = tmpFunction.GetType().GetProperty(parsedList(indx))
                                 Try
-                                    prInf.SetValue(tmpUser, Convert.ChangeType(valuesList(indx), prInf.PropertyType), Nothing)
+                                    prInf.SetValue(tmpFunction, Convert.ChangeType(valuesList(indx), prInf.PropertyType), Nothing)
                                 Catch ex As Exception
 
                                 End Try
-                                If lastValue = parsedList(indx) Then
-                                    funList.Add(tmpUser)
+                                If lastTag = parsedList(indx) Then
+                                    funList.Add(tmpFunction)
                                 End If
                             Next
                         Else
@@ -1873,7 +1865,6 @@ Public Class GalneNiaTcpClient
                 valuesList.Add(Convert.ToString(fId))
                 Dim xmlString As String = ""
                 Dim recString As String = ""
-                Dim lastIndex As Integer = 0
 
                 If objXml.CreateXml(parsedList, valuesList, xmlString, True) = 0 Then
                     ret = SendMessage(xmlString, recString, 87)
@@ -1955,11 +1946,11 @@ Public Class GalneNiaTcpClient
                             ret = objXml.ParseXml(parsedList, valuesList, recString, True)
                             Dim listCount = parsedList.Count
                             If ret = 0 And listCount > 0 Then
-                                Dim lastIndex As String = parsedList(0)
-                                Dim lastValue As String = parsedList(listCount - 1)
+                                Dim firstTag As String = parsedList(0)
+                                Dim lastTag As String = parsedList(listCount - 1)
                                 Dim TempTransaction As GalneNiaTransaction
                                 For indx As Integer = 0 To listCount - 1
-                                    If (lastIndex = parsedList(indx)) Then
+                                    If (firstTag = parsedList(indx)) Then
                                         TempTransaction = New GalneNiaTransaction
                                     End If
                                     Dim prInf As PropertyInfo = TempTransaction.GetType().GetProperty(parsedList(indx))
@@ -1967,7 +1958,7 @@ Public Class GalneNiaTcpClient
                                         prInf.SetValue(TempTransaction, Convert.ChangeType(valuesList(indx), prInf.PropertyType), Nothing)
                                     Catch ex As Exception
                                     End Try
-                                    If lastValue = parsedList(indx) Then
+                                    If lastTag = parsedList(indx) Then
                                         ' The scan stops at the first record dated after toDateTime.
                                         ' That record and every record after it in the reply are
                                         ' dropped, even those whose dates fall within range. A TDate
@@ -2051,7 +2042,6 @@ Public Class GalneNiaTcpClient
                 valuesList.Add(toDateTime.ToString("yyyy-MM-dd HH:mm:ss"))
                 Dim xmlString As String = ""
                 Dim recString As String = ""
-                Dim lastIndex As Integer = 0
                 If objXml.CreateXml(parsedList, valuesList, xmlString, True) = 0 Then
                     ret = SendMessage(xmlString, recString, 63)
                     If ret = 0 Then
@@ -2098,7 +2088,6 @@ Public Class GalneNiaTcpClient
                 valuesList.Add("Clear")
                 Dim xmlString As String = ""
                 Dim recString As String = ""
-                Dim lastIndex As Integer = 0
                 If objXml.CreateXml(parsedList, valuesList, xmlString, True) = 0 Then
                     ' Only a matching reply code is checked; the body is not read.
                     ret = SendMessage(xmlString, recString, 632)
@@ -3083,12 +3072,12 @@ Public Class GalneNiaTcpClient
                                 ' "Serial No:", trimmed. Example: "Serial No: 12AB" gives "12AB",
                                 ' and "Serial No: 12:AB" gives "12". Without that label,
                                 ' serialNumber is empty and SUCCESS is returned.
-                                Dim splitdate() As String = valuesList(0).Split(System.Text.Encoding.ASCII.GetString(New Byte() {10}))
+                                Dim infoLines() As String = valuesList(0).Split(vbLf)
                                 Dim Cnt As Integer
-                                For Cnt = 0 To splitdate.Length - 1 Step 1
-                                    If splitdate(Cnt).Contains("Serial No:") Then
+                                For Cnt = 0 To infoLines.Length - 1 Step 1
+                                    If infoLines(Cnt).Contains("Serial No:") Then
                                         Try
-                                            serialNumber = splitdate(Cnt).Split(":")(1).Trim
+                                            serialNumber = infoLines(Cnt).Split(":")(1).Trim
                                         Catch ex As Exception
                                         End Try
                                         Exit For
@@ -3294,36 +3283,34 @@ Public Class GalneNiaTcpClient
                     Array.Copy(firmware, sendIndex, sendBytes, 0, maxSend)
                     parsedList.Add("Firmware")
                     valuesList.Add(Convert.ToBase64String(sendBytes))
-                    Dim len As Integer = Convert.ToBase64String(sendBytes).Length
                     parsedList.Add("FirmwareSize")
                     valuesList.Add(maxSend.ToString)
                     parsedList.Add("TotalCount")
                     valuesList.Add(TotalCount)
                     parsedList.Add("FirmwareCount")
                     valuesList.Add(firmwareCount.ToString)
-                    Dim xmlstring1 As String = ""
-                    Dim recstring1 As String = ""
-                    If objXml.CreateXml(parsedList, valuesList, xmlstring1, True) = 0 Then
-                        Dim xmllen As Integer = xmlstring1.Length
+                    Dim xmlString As String = ""
+                    Dim recString As String = ""
+                    If objXml.CreateXml(parsedList, valuesList, xmlString, True) = 0 Then
 
-                        ret = SendMessage(xmlstring1, recstring1, 626)
+                        ret = SendMessage(xmlString, recString, 626)
 
                         If ret = 0 Then
                             parsedList.Clear()
                             valuesList.Clear()
-                            ret = objXml.ParseXml(parsedList, valuesList, recstring1, True)
+                            ret = objXml.ParseXml(parsedList, valuesList, recString, True)
                             Dim listCount = parsedList.Count
                             If ret = 0 And listCount > 0 Then
                                 ' Each chunk's status comes from its reply body through getError.
                                 ' An error reported there does not stop the loop, so the result
                                 ' reflects the last chunk sent. A timeout, a 999 reply or a
                                 ' non-matching reply code stops at once.
-                                getError(err, recstring1)
+                                getError(err, recString)
                             Else
-                                getError(err, recstring1)
+                                getError(err, recString)
                             End If
                         ElseIf ret = 1 Then
-                            getError(err, recstring1)
+                            getError(err, recString)
                             Exit While
                         ElseIf ret = -1 Then
                             err.errType = GalneNiaErrorClass.ErrorType.UNKNOWNEROR
@@ -3645,7 +3632,6 @@ Public Class GalneNiaTcpClient
                 valuesList.Add(userId)
                 Dim xmlString As String = ""
                 Dim recString As String = ""
-                Dim lastIndex As Integer = 0
 
                 If objXml.CreateXml(parsedList, valuesList, xmlString, True) = 0 Then
                     ' Only a matching reply code is checked; the body is not read.

@@ -2,8 +2,6 @@
 ''' xml parser for receiving/sending real biometrics device
 ''' </summary>
 Friend Class GalneNiaXmlParser
-    Private Keybuffer As Byte() = New Byte(31) {}
-
     Private strKey As String = "YOUR_32_CHARACTER_ENCRYPTION_KEY"
     Dim aesEncryptObj As New System.Security.Cryptography.RijndaelManaged
     Public encoder As New System.Text.ASCIIEncoding
@@ -56,16 +54,16 @@ Friend Class GalneNiaXmlParser
                 xmlWriter.WriteStartElement("Record")
                 xmlWriter.WriteEndElement()
             Else
-                Dim staticname As String
-                Dim staticlast As String
-                staticname = fieldName(0)
-                staticlast = fieldName(fieldName.Count - 1)
+                Dim firstTag As String
+                Dim lastTag As String
+                firstTag = fieldName(0)
+                lastTag = fieldName(fieldName.Count - 1)
                 For i As Integer = 0 To fieldName.Count - 1
-                    If fieldName(i) = staticname Then
+                    If fieldName(i) = firstTag Then
                         xmlWriter.WriteStartElement("Record") 'start: <Record>
                     End If
                     xmlWriter.WriteElementString(fieldName(i), fieldVal(i))
-                    If fieldName(i) = staticlast Then
+                    If fieldName(i) = lastTag Then
                         xmlWriter.WriteEndElement() ' </Record>
                     End If
                 Next
@@ -75,7 +73,6 @@ Friend Class GalneNiaXmlParser
             xmlWriter.Flush()
             xmlWriter.Close()
 
-            Dim ascii As New System.Text.ASCIIEncoding()
             Dim xmlString As String = Stringwriter.GetStringBuilder().ToString()
             Stringwriter.Close()
             Return EncodeXml(xmlString, xmlstr, IsCompress, False)
@@ -150,14 +147,14 @@ Friend Class GalneNiaXmlParser
         End If
         Dim xmlWriterSettings As New System.Xml.XmlWriterSettings()
         xmlWriterSettings.OmitXmlDeclaration = True
-        Dim Stringwriter2 As System.IO.StringWriter = New System.IO.StringWriter()
-        Dim xmlWriter2 As System.Xml.XmlWriter = System.Xml.XmlWriter.Create(Stringwriter2, xmlWriterSettings)
-        xmlWriter2.WriteStartElement("Auth") 'start: <Auth>
-        xmlWriter2.WriteElementString("Data", Convert.ToBase64String(encrypted)) 'element: <Data>le3pc0bo7TdCDWG0nu0VBQ==</Data>
-        xmlWriter2.WriteEndElement() ' </Auth>
-        xmlWriter2.Flush()
-        xmlWriter2.Close()
-        xmlstr = Stringwriter2.GetStringBuilder().ToString() '<Auth><Data>le3pc0bo7TdCDWG0nu0VBQ==</Data></Auth>
+        Dim Stringwriter As System.IO.StringWriter = New System.IO.StringWriter()
+        Dim xmlWriter As System.Xml.XmlWriter = System.Xml.XmlWriter.Create(Stringwriter, xmlWriterSettings)
+        xmlWriter.WriteStartElement("Auth") 'start: <Auth>
+        xmlWriter.WriteElementString("Data", Convert.ToBase64String(encrypted)) 'element: <Data>le3pc0bo7TdCDWG0nu0VBQ==</Data>
+        xmlWriter.WriteEndElement() ' </Auth>
+        xmlWriter.Flush()
+        xmlWriter.Close()
+        xmlstr = Stringwriter.GetStringBuilder().ToString() '<Auth><Data>le3pc0bo7TdCDWG0nu0VBQ==</Data></Auth>
         Return 0
     End Function
     ''' <summary>
