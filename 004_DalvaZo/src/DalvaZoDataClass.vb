@@ -31,9 +31,7 @@ Public Class DalvaZoDataParser
         Dim errClass As New DalvaZoErrorClass
         errClass.errType = DalvaZoErrorClass.ErrorType.SUCCESS
         errClass.msg = "Success"
-        Dim colNames, colValues As New List(Of String)
 
-        Dim tag As String = ""
         Try
             Using reader As XmlReader = XmlReader.Create(New StringReader(xmlstr))
                 ' The whole document is scanned, so if Data or SNo occurs more than once the last
@@ -73,7 +71,7 @@ Public Class DalvaZoDataParser
         ' not guarantee. Each value is converted to String with CType, and a Nothing value stays
         ' Nothing.
         For Each colInfo As PropertyInfo In pingInfo.[GetType]().GetProperties()
-            colNames.Add(Convert.ToString(colInfo.Name))
+            colNames.Add(colInfo.Name)
             colValues.Add(CType(colInfo.GetValue(pingInfo, Nothing), String))
         Next
         objXml.AddXmlRecord(colNames, colValues, xmlstr)
@@ -85,10 +83,9 @@ Public Class DalvaZoDataParser
         errClass.errType = DalvaZoErrorClass.ErrorType.SUCCESS
         errClass.msg = "Success"
         Dim colNames, colValues As New List(Of String)
-        Dim tag As String = ""
         Dim resultCode As Int32 = objXml.ParseXml(colNames, colValues, encryptedData, False, True)
         If (0 = resultCode) AndAlso (colNames.Count > 0) Then
-            Dim numOfColumns As Object = colNames.Count
+            Dim numOfColumns As Integer = colNames.Count
             ' The list is cleared only on this path. On an error result it keeps whatever the
             ' caller passed in. userList must not be Nothing.
             userList.Clear()
@@ -139,10 +136,9 @@ Public Class DalvaZoDataParser
         errClass.errType = DalvaZoErrorClass.ErrorType.SUCCESS
         errClass.msg = "Success"
         Dim colNames, colValues As New List(Of String)
-        Dim tag As String = ""
         Dim resultCode As Int32 = objXml.ParseXml(colNames, colValues, encryptedData, False, True)
         If (0 = resultCode) AndAlso (colNames.Count > 0) Then
-            Dim numOfColumns As Object = colNames.Count
+            Dim numOfColumns As Integer = colNames.Count
             If (numOfColumns > 0) Then
                 For i As Integer = 0 To numOfColumns - 1
                     ' This fills the caller's object in place. Properties absent from the message
@@ -174,10 +170,9 @@ Public Class DalvaZoDataParser
         errClass.errType = DalvaZoErrorClass.ErrorType.SUCCESS
         errClass.msg = "Success"
         Dim colNames, colValues As New List(Of String)
-        Dim tag As String = ""
         Dim resultCode As Int32 = objXml.ParseXml(colNames, colValues, encryptedData, False, True)
         If (0 = resultCode) AndAlso (colNames.Count > 0) Then
-            Dim numOfColumns As Object = colNames.Count
+            Dim numOfColumns As Integer = colNames.Count
             userIdList.Clear()
             If (numOfColumns > 0) Then
                 ' Only the first DeleteTimeStamp is taken out. Every other value becomes an id, in
@@ -206,10 +201,9 @@ Public Class DalvaZoDataParser
         errClass.errType = DalvaZoErrorClass.ErrorType.SUCCESS
         errClass.msg = "Success"
         Dim colNames, colValues As New List(Of String)
-        Dim tag As String = ""
         Dim resultCode As Int32 = objXml.ParseXml(colNames, colValues, encryptedData, False, True)
         If (0 = resultCode) AndAlso (colNames.Count > 0) Then
-            Dim numOfColumns As Object = colNames.Count
+            Dim numOfColumns As Integer = colNames.Count
             userIdList.Clear()
             If (numOfColumns > 0) Then
                 ' Each of these three columns is removed at most once, name and value together, so
@@ -248,10 +242,9 @@ Public Class DalvaZoDataParser
         errClass.errType = DalvaZoErrorClass.ErrorType.SUCCESS
         errClass.msg = "Success"
         Dim colNames, colValues As New List(Of String)
-        Dim tag As String = ""
         Dim resultCode As Int32 = objXml.ParseXml(colNames, colValues, encryptedData, False, True)
         If (0 = resultCode) AndAlso (colNames.Count > 0) Then
-            Dim numOfColumns As Object = colNames.Count
+            Dim numOfColumns As Integer = colNames.Count
             Dim firstItem As String
             Dim lastItem As String
             logList.Clear()
@@ -292,11 +285,10 @@ Public Class DalvaZoDataParser
         errClass.errType = DalvaZoErrorClass.ErrorType.SUCCESS
         errClass.msg = "Success"
         Dim colNames, colValues As New List(Of String)
-        Dim tag As String = ""
         Dim resultCode As Int32 = objXml.ParseXml(colNames, colValues, encryptedData, False, True)
         If (0 = resultCode) AndAlso (colNames.Count > 0) Then
 
-            Dim numOfColumns As Object = colNames.Count
+            Dim numOfColumns As Integer = colNames.Count
             ' With fewer than two columns nothing is checked, the result stays SUCCESS, and both
             ' outputs keep their previous values.
             If (numOfColumns >= 2) Then
@@ -331,11 +323,11 @@ Public Class DalvaZoDataParser
         ' colValues must stay the same length, since each name pairs with the value at the same
         ' index.
         colNames.Add("OperationName")
-        colValues.Add(CShort(36).ToString())
+        colValues.Add(DalvaZoCommand.CMD_UPDATEUSER.ToString())
         colNames.Add("OpId")
         colValues.Add(operationId.ToString())
         For Each colInfo As PropertyInfo In userInfo.[GetType]().GetProperties()
-            colNames.Add(Convert.ToString(colInfo.Name))
+            colNames.Add(colInfo.Name)
             colValues.Add(CType(colInfo.GetValue(userInfo, Nothing), String))
         Next
         objXml.AddXmlRecord(colNames, colValues, xmlstr)
@@ -348,7 +340,7 @@ Public Class DalvaZoDataParser
         Dim colNames, colValues As New List(Of String)
         xmlstr = ""
         colNames.Add("OperationName")
-        colValues.Add(CShort(37).ToString())
+        colValues.Add(DalvaZoCommand.CMD_DELETEUSER.ToString())
         colNames.Add("OpId")
         colValues.Add(operationId.ToString())
         colNames.Add("UserId")
@@ -363,7 +355,7 @@ Public Class DalvaZoDataParser
         Dim colNames, colValues As New List(Of String)
         xmlstr = ""
         colNames.Add("OperationName")
-        colValues.Add(CShort(32).ToString())
+        colValues.Add(DalvaZoCommand.CMD_GETUSERDETAILS.ToString())
         colNames.Add("OpId")
         colValues.Add(operationId.ToString())
         colNames.Add("UserId")
@@ -378,7 +370,7 @@ Public Class DalvaZoDataParser
         Dim colNames, colValues As New List(Of String)
         xmlstr = ""
         colNames.Add("OperationName")
-        colValues.Add(CShort(40).ToString())
+        colValues.Add(DalvaZoCommand.CMD_GETUSERIDS.ToString())
         colNames.Add("OpId")
         colValues.Add(operationId.ToString())
         objXml.AddXmlRecord(colNames, colValues, xmlstr)
@@ -392,7 +384,7 @@ Public Class DalvaZoDataParser
         Dim colNames, colValues As New List(Of String)
         xmlstr = ""
         colNames.Add("OperationName")
-        colValues.Add(CShort(51).ToString())
+        colValues.Add(DalvaZoCommand.CMD_INVOKEENROLUSER.ToString())
         colNames.Add("OpId")
         colValues.Add(operationId.ToString())
         objXml.AddXmlRecord(colNames, colValues, xmlstr)
@@ -406,11 +398,11 @@ Public Class DalvaZoDataParser
         Dim colNames, colValues As New List(Of String)
         xmlstr = ""
         colNames.Add("OperationName")
-        colValues.Add(CShort(611).ToString())
+        colValues.Add(DalvaZoCommand.CMD_UPDATEUSERPIC.ToString())
         colNames.Add("OpId")
         colValues.Add(operationId.ToString())
         For Each colInfo As PropertyInfo In picInfo.[GetType]().GetProperties()
-            colNames.Add(Convert.ToString(colInfo.Name))
+            colNames.Add(colInfo.Name)
             colValues.Add(CType(colInfo.GetValue(picInfo, Nothing), String))
         Next
         objXml.AddXmlRecord(colNames, colValues, xmlstr)
@@ -423,7 +415,7 @@ Public Class DalvaZoDataParser
         Dim colNames, colValues As New List(Of String)
         xmlstr = ""
         colNames.Add("OperationName")
-        colValues.Add(CShort(414).ToString())
+        colValues.Add(DalvaZoCommand.CMD_SETWEBSERVERSETTINGS.ToString())
         colNames.Add("OpId")
         colValues.Add(operationId.ToString())
         colNames.Add("WebServerURL")
@@ -438,7 +430,7 @@ Public Class DalvaZoDataParser
         Dim colNames, colValues As New List(Of String)
         xmlstr = ""
         colNames.Add("OperationName")
-        colValues.Add(CShort(404).ToString())
+        colValues.Add(DalvaZoCommand.CMD_SETNETWORKSETTINGS.ToString())
         colNames.Add("OpId")
         colValues.Add(operationId.ToString())
         colNames.Add("IP")
@@ -459,7 +451,6 @@ Public Class DalvaZoDataParser
         errClass.errType = DalvaZoErrorClass.ErrorType.SUCCESS
         errClass.msg = "Success"
         Dim colNames, colValues As New List(Of String)
-        Dim tag As String = ""
         Dim resultCode As Int32 = objXml.ParseXml(colNames, colValues, encryptedData, False, True)
         ' An empty column list still counts as success here. Each missing field falls back to an
         ' empty string or False.
@@ -522,7 +513,7 @@ Public Class DalvaZoDataParser
         ' Every property of userInfo is written with no OperationName or OpId columns in front of
         ' it.
         For Each colInfo As PropertyInfo In userInfo.[GetType]().GetProperties()
-            colNames.Add(Convert.ToString(colInfo.Name))
+            colNames.Add(colInfo.Name)
             colValues.Add(CType(colInfo.GetValue(userInfo, Nothing), String))
         Next
 
@@ -538,7 +529,7 @@ Public Class DalvaZoDataParser
         xmlstr = ""
         colNames.Add("OperationName")
         ' This uses the same operation code as importEnrolUser, with UserId and EnrollType added.
-        colValues.Add(CShort(51).ToString())
+        colValues.Add(DalvaZoCommand.CMD_INVOKEENROLUSER.ToString())
         colNames.Add("OpId")
         colValues.Add(operationId.ToString())
         colNames.Add("UserId")
