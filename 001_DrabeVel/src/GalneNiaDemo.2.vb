@@ -32,7 +32,7 @@ Partial Public Class GalneNiaDemo
         ' parsed value, 1 January 4000, becomes the default expiry shown in the picker.
         Date.TryParse("4000-01-01", ur_DTPickerExpDt.Value)
 
-        Dim lst1 As New List(Of ComboBoxValue)
+        Dim cardTypes As New List(Of ComboBoxValue)
         Dim objVal As ComboBoxValue
 
         'Card Types
@@ -42,38 +42,38 @@ Partial Public Class GalneNiaDemo
         ' the first item.
         objVal.Name = ""
         objVal.Value = ""
-        lst1.Add(objVal)
+        cardTypes.Add(objVal)
 
         objVal = New ComboBoxValue
         ' Name is the text shown in the list and Value is what SelectedValue returns, so choosing
         ' "EM" yields "Proxy".
         objVal.Name = "EM"
         objVal.Value = "Proxy"
-        lst1.Add(objVal)
+        cardTypes.Add(objVal)
 
         objVal = New ComboBoxValue
         objVal.Name = "Mifare"
         objVal.Value = "MifarePlain"
-        lst1.Add(objVal)
+        cardTypes.Add(objVal)
 
         objVal = New ComboBoxValue
         objVal.Name = "Digant Mifare"
         objVal.Value = "MifareDigant"
-        lst1.Add(objVal)
+        cardTypes.Add(objVal)
 
         objVal = New ComboBoxValue
         objVal.Name = "HID Multi Class"
         objVal.Value = "HIDiClassSE"
-        lst1.Add(objVal)
+        cardTypes.Add(objVal)
 
         objVal = New ComboBoxValue
         objVal.Name = "QR Reader"
         objVal.Value = "QrMotorola"
-        lst1.Add(objVal)
+        cardTypes.Add(objVal)
 
         ' DisplayMember and ValueMember must match the ComboBoxValue property names exactly, or
         ' the list shows and returns the wrong values.
-        device_ComboBoxCardReaderType.DataSource = lst1
+        device_ComboBoxCardReaderType.DataSource = cardTypes
         device_ComboBoxCardReaderType.DisplayMember = "Name"
         device_ComboBoxCardReaderType.ValueMember = "Value"
 

@@ -11,11 +11,9 @@ Partial Public Class GalneNiaDemo
     ''' connection error shows fixed text instead of err.msg.
     ''' </summary>
     Private Sub checkError(ByVal err As GalneNiaErrorClass)
-        Dim status As String
         Select Case err.errType
             Case GalneNiaErrorClass.ErrorType.SUCCESS
-                status = err.msg
-                MessageBox.Show(status, "Done", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show(err.msg, "Done", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Case GalneNiaErrorClass.ErrorType.CONNECTION_ERROR
                 printMessage("Error : Connection error.")
                 MessageBox.Show("Connection Error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -232,7 +230,7 @@ Partial Public Class GalneNiaDemo
         ' selection and the rest of the settings still load.
         Try
             ' The combo index is the underlying integer of the audio enum value.
-            device_ComboBoxAudio.SelectedIndex = Convert.ToInt32(CType(settings.AudioLevel, GalneNiaDeviceSettings.AudioStatus))
+            device_ComboBoxAudio.SelectedIndex = Convert.ToInt32(settings.AudioLevel)
         Catch ex As Exception
         End Try
         device_TextBoxSrwait.Text = CStr(settings.ScreensaverWaitTime)
@@ -589,7 +587,6 @@ Partial Public Class GalneNiaDemo
 
     Private Sub fun_ButtonDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fun_ButtonDelete.Click
         If fun_TextBoxFunId.TextLength > 0 Then
-            Dim fun As New GalneNiaFunction
             ' Any exception inside this Try, including one thrown by deleteFunction, shows the
             ' integer message.
             Try

@@ -1,11 +1,7 @@
 Imports GalneNia
-Imports System.Data.SqlTypes
-Imports System.IO
 
 Partial Public Class GalneNiaDemo
     Inherits System.Windows.Forms.Form
-
-    ' Fingerprint
 
     ''' <summary>
     ''' Name/value pair for combo box items. Both properties start as empty strings rather than
@@ -320,9 +316,9 @@ Partial Public Class GalneNiaDemo
 
     ' Date And Time
     Private Sub datetime_ButtonGetDate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles datetime_ButtonGetDate.Click
-        Dim getDate1 As String = ""
+        Dim deviceDate As String = ""
         printTime("GetDate Start")
-        Dim err As GalneNiaErrorClass = Client.getDeviceDate(getDate1)
+        Dim err As GalneNiaErrorClass = Client.getDeviceDate(deviceDate)
         printTime("GetDate End")
         If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             ' Clearing the columns also discards the rows left by the previous request before the
@@ -330,7 +326,7 @@ Partial Public Class GalneNiaDemo
             DataGridView.Columns.Clear()
             DataGridView.Columns.Add("Name", "Name")
             DataGridView.Columns.Add("Value", "Value")
-            DataGridView.Rows.Add(New Object() {"Current Date", getDate1})
+            DataGridView.Rows.Add(New Object() {"Current Date", deviceDate})
         Else
             checkError(err)
         End If
@@ -356,15 +352,15 @@ Partial Public Class GalneNiaDemo
     End Sub
 
     Private Sub datetime_ButtonGetTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles datetime_ButtonGetTime.Click
-        Dim getTime1 As String = ""
+        Dim deviceTime As String = ""
         printTime("GetTime Start")
-        Dim err As GalneNiaErrorClass = Client.getDeviceTime(getTime1)
+        Dim err As GalneNiaErrorClass = Client.getDeviceTime(deviceTime)
         printTime("GetTime End")
         If err.errType = GalneNiaErrorClass.ErrorType.SUCCESS Then
             DataGridView.Columns.Clear()
             DataGridView.Columns.Add("Name", "Name")
             DataGridView.Columns.Add("Value", "Value")
-            DataGridView.Rows.Add(New Object() {"Current Time", getTime1})
+            DataGridView.Rows.Add(New Object() {"Current Time", deviceTime})
         Else
             checkError(err)
         End If
@@ -430,8 +426,6 @@ Partial Public Class GalneNiaDemo
                 err = Client.updateFirmware(System.IO.File.ReadAllBytes(fsDlg.FileName))
                 printMessage("UpdateFirmware Receive")
                 checkError(err)
-                If (err.errType = GalneNiaErrorClass.ErrorType.SUCCESS) Then
-                End If
                 printMessage("UpdateFirmware End")
                 printMessage("")
 
@@ -466,8 +460,6 @@ Partial Public Class GalneNiaDemo
             err = Client.unlockDoor(unlkSecs)
             printMessage("UnlockDoor Receive")
             checkError(err)
-            If (err.errType = GalneNiaErrorClass.ErrorType.SUCCESS) Then
-            End If
             printMessage("UnlockDoor End")
             printMessage("")
 
@@ -476,15 +468,12 @@ Partial Public Class GalneNiaDemo
     End Sub
 
     Private Sub sysinfo_btnLockDoor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sysinfo_btnLockDoor.Click
-        Dim unlkSecs As Integer = 0
         Dim err As New GalneNiaErrorClass
         printMessage("LockDoor Start")
         ' Always passes 0; the unlock time box is not read for locking.
-        err = Client.lockDoor(unlkSecs)
+        err = Client.lockDoor(0)
         printMessage("LockDoor Receive")
         checkError(err)
-        If (err.errType = GalneNiaErrorClass.ErrorType.SUCCESS) Then
-        End If
         printMessage("LockDoor End")
         printMessage("")
 
@@ -531,18 +520,18 @@ Partial Public Class GalneNiaDemo
         ' Builds 99 test users with IDs "1" to "99". Each name matches its ID, card, face,
         ' fingerprint and password are empty, and the expiry date is far in the future.
         For i = 1 To 99
-            Dim rbUser As New GalneNiaUser
-            rbUser.UserId = CStr(i)
-            rbUser.AccessLevel = "U"
-            rbUser.AuthMode = "Card/Finger/Face"
-            rbUser.Card = ""
-            rbUser.ExpiryDate = "4000-01-01"
-            rbUser.Face = ""
-            rbUser.Fp = ""
-            rbUser.GId = 0
-            rbUser.Password = ""
-            rbUser.UserName = CStr(i)
-            userinfo.Add(rbUser)
+            Dim user As New GalneNiaUser
+            user.UserId = CStr(i)
+            user.AccessLevel = "U"
+            user.AuthMode = "Card/Finger/Face"
+            user.Card = ""
+            user.ExpiryDate = "4000-01-01"
+            user.Face = ""
+            user.Fp = ""
+            user.GId = 0
+            user.Password = ""
+            user.UserName = CStr(i)
+            userinfo.Add(user)
         Next
         Dim err As GalneNiaErrorClass = Client.uploadUserList(userinfo, 30000)
 
@@ -550,13 +539,13 @@ Partial Public Class GalneNiaDemo
     End Sub
 
     Private Sub btnEnableWifi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnableWifi.Click
-        ' CInt("1") is 1, which turns Wi-Fi on. The disable button passes 0.
-        Dim err As GalneNiaErrorClass = Client.EnableDisableWifi(CInt("1"))
+        ' 1 turns Wi-Fi on. The disable button passes 0.
+        Dim err As GalneNiaErrorClass = Client.EnableDisableWifi(1)
         checkError(err)
     End Sub
 
     Private Sub btnDisableWifi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDisableWifi.Click
-        Dim err As GalneNiaErrorClass = Client.EnableDisableWifi(CInt("0"))
+        Dim err As GalneNiaErrorClass = Client.EnableDisableWifi(0)
         checkError(err)
     End Sub
 #End Region

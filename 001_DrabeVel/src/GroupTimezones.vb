@@ -60,7 +60,6 @@ Public Class GroupTimezones
     End Sub
 
     Public Function loadTimezones() As Integer
-        Dim Cmd As String = ""
         Dim result As Integer = 0
         Dim Err As New GalneNiaErrorClass
 
@@ -126,7 +125,6 @@ Public Class GroupTimezones
 
     Public Function saveTimezones() As Integer
         Dim Err As GalneNiaErrorClass
-        Dim Cmd As String = ""
         Dim result As Integer = 0
 
         m_GroupTimezonesList.Clear()
