@@ -438,18 +438,18 @@ namespace GalneNiaDemo
 			List<GalneNiaUser> userinfo = new List<GalneNiaUser>();
 			for (int i = 1; i <= 99; i++)
 			{
-				GalneNiaUser rbUser = new GalneNiaUser();
-				rbUser.UserId = Convert.ToString(i);
-				rbUser.AccessLevel = "U";
-				rbUser.AuthMode = "Card/Finger/Face";
-				rbUser.Card = "";
-				rbUser.ExpiryDate = "4000-01-01";
-				rbUser.Face = "";
-				rbUser.Fp = "";
-				rbUser.GId = 0;
-				rbUser.Password = "";
-				rbUser.UserName = Convert.ToString(i);
-				userinfo.Add(rbUser);
+				GalneNiaUser user = new GalneNiaUser();
+				user.UserId = Convert.ToString(i);
+				user.AccessLevel = "U";
+				user.AuthMode = "Card/Finger/Face";
+				user.Card = "";
+				user.ExpiryDate = "4000-01-01";
+				user.Face = "";
+				user.Fp = "";
+				user.GId = 0;
+				user.Password = "";
+				user.UserName = Convert.ToString(i);
+				userinfo.Add(user);
 			}
 			checkError(Client.uploadUserList(userinfo, 30000));
 		}
@@ -970,13 +970,13 @@ namespace GalneNiaDemo
 
 		private void datetime_ButtonGetDate_Click(object sender, EventArgs e)
 		{
-			string getDate = "";
+			string deviceDate = "";
 			printTime("GetDate Start");
-			GalneNiaErrorClass err = Client.getDeviceDate(ref getDate);
+			GalneNiaErrorClass err = Client.getDeviceDate(ref deviceDate);
 			printTime("GetDate End");
 			if (err.errType == GalneNiaErrorClass.ErrorType.SUCCESS)
 			{
-				showNameValue("Current Date", getDate);
+				showNameValue("Current Date", deviceDate);
 			}
 			else
 			{
@@ -1006,13 +1006,13 @@ namespace GalneNiaDemo
 
 		private void datetime_ButtonGetTime_Click(object sender, EventArgs e)
 		{
-			string getTime = "";
+			string deviceTime = "";
 			printTime("GetTime Start");
-			GalneNiaErrorClass err = Client.getDeviceTime(ref getTime);
+			GalneNiaErrorClass err = Client.getDeviceTime(ref deviceTime);
 			printTime("GetTime End");
 			if (err.errType == GalneNiaErrorClass.ErrorType.SUCCESS)
 			{
-				showNameValue("Current Time", getTime);
+				showNameValue("Current Time", deviceTime);
 			}
 			else
 			{
