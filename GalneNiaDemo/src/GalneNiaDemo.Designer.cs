@@ -216,15 +216,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = device_ButtonSetDevice_Click;
+			EventHandler handler = device_ButtonSetDevice_Click;
 			if (_device_ButtonSetDevice != null)
 			{
-				_device_ButtonSetDevice.Click -= value2;
+				_device_ButtonSetDevice.Click -= handler;
 			}
 			_device_ButtonSetDevice = value;
 			if (_device_ButtonSetDevice != null)
 			{
-				_device_ButtonSetDevice.Click += value2;
+				_device_ButtonSetDevice.Click += handler;
 			}
 		}
 	}
@@ -240,15 +240,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = device_ButtonGetDevice_Click;
+			EventHandler handler = device_ButtonGetDevice_Click;
 			if (_device_ButtonGetDevice != null)
 			{
-				_device_ButtonGetDevice.Click -= value2;
+				_device_ButtonGetDevice.Click -= handler;
 			}
 			_device_ButtonGetDevice = value;
 			if (_device_ButtonGetDevice != null)
 			{
-				_device_ButtonGetDevice.Click += value2;
+				_device_ButtonGetDevice.Click += handler;
 			}
 		}
 	}
@@ -354,15 +354,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = datetime_ButtonCurrentTime_Click;
+			EventHandler handler = datetime_ButtonCurrentTime_Click;
 			if (_datetime_ButtonCurrentTime != null)
 			{
-				_datetime_ButtonCurrentTime.Click -= value2;
+				_datetime_ButtonCurrentTime.Click -= handler;
 			}
 			_datetime_ButtonCurrentTime = value;
 			if (_datetime_ButtonCurrentTime != null)
 			{
-				_datetime_ButtonCurrentTime.Click += value2;
+				_datetime_ButtonCurrentTime.Click += handler;
 			}
 		}
 	}
@@ -378,15 +378,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = datetime_ButtonCurrentDt_Click;
+			EventHandler handler = datetime_ButtonCurrentDt_Click;
 			if (_datetime_ButtonCurrentDt != null)
 			{
-				_datetime_ButtonCurrentDt.Click -= value2;
+				_datetime_ButtonCurrentDt.Click -= handler;
 			}
 			_datetime_ButtonCurrentDt = value;
 			if (_datetime_ButtonCurrentDt != null)
 			{
-				_datetime_ButtonCurrentDt.Click += value2;
+				_datetime_ButtonCurrentDt.Click += handler;
 			}
 		}
 	}
@@ -402,15 +402,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = datetime_ButtonSetTime_Click;
+			EventHandler handler = datetime_ButtonSetTime_Click;
 			if (_datetime_ButtonSetTime != null)
 			{
-				_datetime_ButtonSetTime.Click -= value2;
+				_datetime_ButtonSetTime.Click -= handler;
 			}
 			_datetime_ButtonSetTime = value;
 			if (_datetime_ButtonSetTime != null)
 			{
-				_datetime_ButtonSetTime.Click += value2;
+				_datetime_ButtonSetTime.Click += handler;
 			}
 		}
 	}
@@ -426,15 +426,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = datetime_ButtonGetTime_Click;
+			EventHandler handler = datetime_ButtonGetTime_Click;
 			if (_datetime_ButtonGetTime != null)
 			{
-				_datetime_ButtonGetTime.Click -= value2;
+				_datetime_ButtonGetTime.Click -= handler;
 			}
 			_datetime_ButtonGetTime = value;
 			if (_datetime_ButtonGetTime != null)
 			{
-				_datetime_ButtonGetTime.Click += value2;
+				_datetime_ButtonGetTime.Click += handler;
 			}
 		}
 	}
@@ -450,15 +450,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = datetime_ButtonSetDate_Click;
+			EventHandler handler = datetime_ButtonSetDate_Click;
 			if (_datetime_ButtonSetDate != null)
 			{
-				_datetime_ButtonSetDate.Click -= value2;
+				_datetime_ButtonSetDate.Click -= handler;
 			}
 			_datetime_ButtonSetDate = value;
 			if (_datetime_ButtonSetDate != null)
 			{
-				_datetime_ButtonSetDate.Click += value2;
+				_datetime_ButtonSetDate.Click += handler;
 			}
 		}
 	}
@@ -474,15 +474,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = datetime_ButtonGetDate_Click;
+			EventHandler handler = datetime_ButtonGetDate_Click;
 			if (_datetime_ButtonGetDate != null)
 			{
-				_datetime_ButtonGetDate.Click -= value2;
+				_datetime_ButtonGetDate.Click -= handler;
 			}
 			_datetime_ButtonGetDate = value;
 			if (_datetime_ButtonGetDate != null)
 			{
-				_datetime_ButtonGetDate.Click += value2;
+				_datetime_ButtonGetDate.Click += handler;
 			}
 		}
 	}
@@ -573,15 +573,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = sysinfo_btnLockDoor_Click;
+			EventHandler handler = sysinfo_btnLockDoor_Click;
 			if (_sysinfo_btnLockDoor != null)
 			{
-				_sysinfo_btnLockDoor.Click -= value2;
+				_sysinfo_btnLockDoor.Click -= handler;
 			}
 			_sysinfo_btnLockDoor = value;
 			if (_sysinfo_btnLockDoor != null)
 			{
-				_sysinfo_btnLockDoor.Click += value2;
+				_sysinfo_btnLockDoor.Click += handler;
 			}
 		}
 	}
@@ -597,15 +597,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = sysinfo_btnUnlockDoor_Click;
+			EventHandler handler = sysinfo_btnUnlockDoor_Click;
 			if (_sysinfo_btnUnlockDoor != null)
 			{
-				_sysinfo_btnUnlockDoor.Click -= value2;
+				_sysinfo_btnUnlockDoor.Click -= handler;
 			}
 			_sysinfo_btnUnlockDoor = value;
 			if (_sysinfo_btnUnlockDoor != null)
 			{
-				_sysinfo_btnUnlockDoor.Click += value2;
+				_sysinfo_btnUnlockDoor.Click += handler;
 			}
 		}
 	}
@@ -666,15 +666,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = sysinfo_ButtonUpdate_Click;
+			EventHandler handler = sysinfo_ButtonUpdate_Click;
 			if (_sysinfo_ButtonUpdate != null)
 			{
-				_sysinfo_ButtonUpdate.Click -= value2;
+				_sysinfo_ButtonUpdate.Click -= handler;
 			}
 			_sysinfo_ButtonUpdate = value;
 			if (_sysinfo_ButtonUpdate != null)
 			{
-				_sysinfo_ButtonUpdate.Click += value2;
+				_sysinfo_ButtonUpdate.Click += handler;
 			}
 		}
 	}
@@ -690,15 +690,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = sysinfo_Button_Restart_Click;
+			EventHandler handler = sysinfo_Button_Restart_Click;
 			if (_sysinfo_Button_Restart != null)
 			{
-				_sysinfo_Button_Restart.Click -= value2;
+				_sysinfo_Button_Restart.Click -= handler;
 			}
 			_sysinfo_Button_Restart = value;
 			if (_sysinfo_Button_Restart != null)
 			{
-				_sysinfo_Button_Restart.Click += value2;
+				_sysinfo_Button_Restart.Click += handler;
 			}
 		}
 	}
@@ -714,15 +714,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = sysinfo_ButtonGet_Click;
+			EventHandler handler = sysinfo_ButtonGet_Click;
 			if (_sysinfo_ButtonGet != null)
 			{
-				_sysinfo_ButtonGet.Click -= value2;
+				_sysinfo_ButtonGet.Click -= handler;
 			}
 			_sysinfo_ButtonGet = value;
 			if (_sysinfo_ButtonGet != null)
 			{
-				_sysinfo_ButtonGet.Click += value2;
+				_sysinfo_ButtonGet.Click += handler;
 			}
 		}
 	}
@@ -738,15 +738,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = btnUploadUsers_Click;
+			EventHandler handler = btnUploadUsers_Click;
 			if (_btnUploadUsers != null)
 			{
-				_btnUploadUsers.Click -= value2;
+				_btnUploadUsers.Click -= handler;
 			}
 			_btnUploadUsers = value;
 			if (_btnUploadUsers != null)
 			{
-				_btnUploadUsers.Click += value2;
+				_btnUploadUsers.Click += handler;
 			}
 		}
 	}
@@ -822,15 +822,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = btnDisableWifi_Click;
+			EventHandler handler = btnDisableWifi_Click;
 			if (_btnDisableWifi != null)
 			{
-				_btnDisableWifi.Click -= value2;
+				_btnDisableWifi.Click -= handler;
 			}
 			_btnDisableWifi = value;
 			if (_btnDisableWifi != null)
 			{
-				_btnDisableWifi.Click += value2;
+				_btnDisableWifi.Click += handler;
 			}
 		}
 	}
@@ -846,15 +846,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = btnEnableWifi_Click;
+			EventHandler handler = btnEnableWifi_Click;
 			if (_btnEnableWifi != null)
 			{
-				_btnEnableWifi.Click -= value2;
+				_btnEnableWifi.Click -= handler;
 			}
 			_btnEnableWifi = value;
 			if (_btnEnableWifi != null)
 			{
-				_btnEnableWifi.Click += value2;
+				_btnEnableWifi.Click += handler;
 			}
 		}
 	}
@@ -930,15 +930,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = ButtonGetUserCount_Click;
+			EventHandler handler = ButtonGetUserCount_Click;
 			if (_ButtonGetUserCount != null)
 			{
-				_ButtonGetUserCount.Click -= value2;
+				_ButtonGetUserCount.Click -= handler;
 			}
 			_ButtonGetUserCount = value;
 			if (_ButtonGetUserCount != null)
 			{
-				_ButtonGetUserCount.Click += value2;
+				_ButtonGetUserCount.Click += handler;
 			}
 		}
 	}
@@ -954,15 +954,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = ButtonGetTransactionCount_Click;
+			EventHandler handler = ButtonGetTransactionCount_Click;
 			if (_ButtonGetTransactionCount != null)
 			{
-				_ButtonGetTransactionCount.Click -= value2;
+				_ButtonGetTransactionCount.Click -= handler;
 			}
 			_ButtonGetTransactionCount = value;
 			if (_ButtonGetTransactionCount != null)
 			{
-				_ButtonGetTransactionCount.Click += value2;
+				_ButtonGetTransactionCount.Click += handler;
 			}
 		}
 	}
@@ -978,15 +978,15 @@ public partial class GalneNiaDemo : Form
 		[DebuggerNonUserCode]
 		set
 		{
-			EventHandler value2 = btnClearAdmin_Click;
+			EventHandler handler = btnClearAdmin_Click;
 			if (_btnClearAdmin != null)
 			{
-				_btnClearAdmin.Click -= value2;
+				_btnClearAdmin.Click -= handler;
 			}
 			_btnClearAdmin = value;
 			if (_btnClearAdmin != null)
 			{
-				_btnClearAdmin.Click += value2;
+				_btnClearAdmin.Click += handler;
 			}
 		}
 	}

@@ -70,12 +70,12 @@ namespace GalneNiaDemo
                 // The handler delegate is built fresh on every assignment. Removal still works
                 // because delegates compare equal when they share a target and a method, so this
                 // new instance detaches the subscription made by an earlier call.
-                System.EventHandler evr = new System.EventHandler(ButtonUpdateFun_Click);
+                System.EventHandler handler = new System.EventHandler(ButtonUpdateFun_Click);
                 // Detach from the outgoing button before the field is overwritten. Once the field
                 // holds the new value, the old button can no longer be reached, and it would keep
                 // calling ButtonUpdateFun_Click.
                 if ((this._ButtonUpdateFun != null))
-                    this._ButtonUpdateFun.Click -= evr;
+                    this._ButtonUpdateFun.Click -= handler;
                 // The swap must sit between the unhook and the hook. If it moved above the unhook,
                 // the new button would be unhooked and the old one left attached.
                 this._ButtonUpdateFun = value;
@@ -83,7 +83,7 @@ namespace GalneNiaDemo
                 // button unhooks it and then hooks it again, so it ends with exactly one
                 // subscription and the handler never runs twice per click.
                 if ((this._ButtonUpdateFun != null))
-                    this._ButtonUpdateFun.Click += evr;
+                    this._ButtonUpdateFun.Click += handler;
             }
         }
 
@@ -102,14 +102,14 @@ namespace GalneNiaDemo
                 // This follows the same unhook, swap and hook pattern as ButtonUpdateFun. The
                 // delegate equality on ButtonGetFunctions_Click is what lets the fresh instance
                 // remove the old subscription.
-                System.EventHandler evr = new System.EventHandler(ButtonGetFunctions_Click);
+                System.EventHandler handler = new System.EventHandler(ButtonGetFunctions_Click);
                 if ((this._ButtonGetFunctions != null))
-                    this._ButtonGetFunctions.Click -= evr;
+                    this._ButtonGetFunctions.Click -= handler;
                 // If this line moved above the unhook, the old button would keep firing
                 // ButtonGetFunctions_Click after being replaced.
                 this._ButtonGetFunctions = value;
                 if ((this._ButtonGetFunctions != null))
-                    this._ButtonGetFunctions.Click += evr;
+                    this._ButtonGetFunctions.Click += handler;
             }
         }
 
@@ -186,13 +186,13 @@ namespace GalneNiaDemo
                 // Because the unhook runs before the swap, the log-clearing handler stays attached
                 // to at most one button. A stale button left subscribed could clear logs from a
                 // control no longer shown.
-                System.EventHandler evr = new System.EventHandler(ButtonClrTransLogs_Click);
+                System.EventHandler handler = new System.EventHandler(ButtonClrTransLogs_Click);
                 if ((this._ButtonClrTransLogs != null))
-                    this._ButtonClrTransLogs.Click -= evr;
+                    this._ButtonClrTransLogs.Click -= handler;
                 this._ButtonClrTransLogs = value;
                 // A null value leaves no button wired to ButtonClrTransLogs_Click.
                 if ((this._ButtonClrTransLogs != null))
-                    this._ButtonClrTransLogs.Click += evr;
+                    this._ButtonClrTransLogs.Click += handler;
             }
         }
 
@@ -249,14 +249,14 @@ namespace GalneNiaDemo
             {
                 // The delegate is rebuilt on each set. Equality on target and method lets it
                 // detach the previous subscription to ButtonGetTransactionLogs_Click.
-                System.EventHandler evr = new System.EventHandler(ButtonGetTransactionLogs_Click);
+                System.EventHandler handler = new System.EventHandler(ButtonGetTransactionLogs_Click);
                 if ((this._ButtonGetTransactionLogs != null))
-                    this._ButtonGetTransactionLogs.Click -= evr;
+                    this._ButtonGetTransactionLogs.Click -= handler;
                 // The swap happens between the unhook and the hook, so at most one button drives
                 // the transaction log fetch.
                 this._ButtonGetTransactionLogs = value;
                 if ((this._ButtonGetTransactionLogs != null))
-                    this._ButtonGetTransactionLogs.Click += evr;
+                    this._ButtonGetTransactionLogs.Click += handler;
             }
         }
 
@@ -415,14 +415,14 @@ namespace GalneNiaDemo
             {
                 // Without the unhook, replacing this button would leave the old one still calling
                 // net_ButtonSetNet_Click.
-                System.EventHandler evr = new System.EventHandler(net_ButtonSetNet_Click);
+                System.EventHandler handler = new System.EventHandler(net_ButtonSetNet_Click);
                 if ((this._net_ButtonSetNet != null))
-                    this._net_ButtonSetNet.Click -= evr;
+                    this._net_ButtonSetNet.Click -= handler;
                 // The field is replaced only after the old button is detached. Reassigning the
                 // same button nets a single subscription.
                 this._net_ButtonSetNet = value;
                 if ((this._net_ButtonSetNet != null))
-                    this._net_ButtonSetNet.Click += evr;
+                    this._net_ButtonSetNet.Click += handler;
             }
         }
 
@@ -440,12 +440,12 @@ namespace GalneNiaDemo
             {
                 // This is the same guarded rewire for net_ButtonGetNet_Click. A null value only
                 // detaches.
-                System.EventHandler evr = new System.EventHandler(net_ButtonGetNet_Click);
+                System.EventHandler handler = new System.EventHandler(net_ButtonGetNet_Click);
                 if ((this._net_ButtonGetNet != null))
-                    this._net_ButtonGetNet.Click -= evr;
+                    this._net_ButtonGetNet.Click -= handler;
                 this._net_ButtonGetNet = value;
                 if ((this._net_ButtonGetNet != null))
-                    this._net_ButtonGetNet.Click += evr;
+                    this._net_ButtonGetNet.Click += handler;
             }
         }
 
@@ -694,12 +694,12 @@ namespace GalneNiaDemo
             {
                 // The old web settings button is detached before the field changes, so only the
                 // current button can send web settings.
-                System.EventHandler evr = new System.EventHandler(web_ButtonSetWeb_Click);
+                System.EventHandler handler = new System.EventHandler(web_ButtonSetWeb_Click);
                 if ((this._web_ButtonSetWeb != null))
-                    this._web_ButtonSetWeb.Click -= evr;
+                    this._web_ButtonSetWeb.Click -= handler;
                 this._web_ButtonSetWeb = value;
                 if ((this._web_ButtonSetWeb != null))
-                    this._web_ButtonSetWeb.Click += evr;
+                    this._web_ButtonSetWeb.Click += handler;
             }
         }
 
@@ -717,12 +717,12 @@ namespace GalneNiaDemo
             {
                 // This is the same guarded rewire for web_ButtonGetWeb_Click. The new subscription
                 // is added only when the assigned value is not null.
-                System.EventHandler evr = new System.EventHandler(web_ButtonGetWeb_Click);
+                System.EventHandler handler = new System.EventHandler(web_ButtonGetWeb_Click);
                 if ((this._web_ButtonGetWeb != null))
-                    this._web_ButtonGetWeb.Click -= evr;
+                    this._web_ButtonGetWeb.Click -= handler;
                 this._web_ButtonGetWeb = value;
                 if ((this._web_ButtonGetWeb != null))
-                    this._web_ButtonGetWeb.Click += evr;
+                    this._web_ButtonGetWeb.Click += handler;
             }
         }
 
@@ -772,12 +772,12 @@ namespace GalneNiaDemo
             {
                 // The unhook, swap and hook order keeps gprs_ButtonSetGPRS_Click tied to one
                 // button at a time.
-                System.EventHandler evr = new System.EventHandler(gprs_ButtonSetGPRS_Click);
+                System.EventHandler handler = new System.EventHandler(gprs_ButtonSetGPRS_Click);
                 if ((this._gprs_ButtonSetGPRS != null))
-                    this._gprs_ButtonSetGPRS.Click -= evr;
+                    this._gprs_ButtonSetGPRS.Click -= handler;
                 this._gprs_ButtonSetGPRS = value;
                 if ((this._gprs_ButtonSetGPRS != null))
-                    this._gprs_ButtonSetGPRS.Click += evr;
+                    this._gprs_ButtonSetGPRS.Click += handler;
             }
         }
 
@@ -795,12 +795,12 @@ namespace GalneNiaDemo
             {
                 // This is the same guarded rewire for gprs_ButtonGetGPRS_Click. Assigning the same
                 // button twice does not double the handler.
-                System.EventHandler evr = new System.EventHandler(gprs_ButtonGetGPRS_Click);
+                System.EventHandler handler = new System.EventHandler(gprs_ButtonGetGPRS_Click);
                 if ((this._gprs_ButtonGetGPRS != null))
-                    this._gprs_ButtonGetGPRS.Click -= evr;
+                    this._gprs_ButtonGetGPRS.Click -= handler;
                 this._gprs_ButtonGetGPRS = value;
                 if ((this._gprs_ButtonGetGPRS != null))
-                    this._gprs_ButtonGetGPRS.Click += evr;
+                    this._gprs_ButtonGetGPRS.Click += handler;
             }
         }
 
@@ -978,12 +978,12 @@ namespace GalneNiaDemo
             {
                 // The old button is detached before the swap, so btnSetWifi_Click fires only from
                 // the current button.
-                System.EventHandler evr = new System.EventHandler(btnSetWifi_Click);
+                System.EventHandler handler = new System.EventHandler(btnSetWifi_Click);
                 if ((this._btnSetWifi != null))
-                    this._btnSetWifi.Click -= evr;
+                    this._btnSetWifi.Click -= handler;
                 this._btnSetWifi = value;
                 if ((this._btnSetWifi != null))
-                    this._btnSetWifi.Click += evr;
+                    this._btnSetWifi.Click += handler;
             }
         }
 
@@ -1001,12 +1001,12 @@ namespace GalneNiaDemo
             {
                 // This is the same guarded rewire for btnGetWifi_Click. A null assignment leaves
                 // it unwired.
-                System.EventHandler evr = new System.EventHandler(btnGetWifi_Click);
+                System.EventHandler handler = new System.EventHandler(btnGetWifi_Click);
                 if ((this._btnGetWifi != null))
-                    this._btnGetWifi.Click -= evr;
+                    this._btnGetWifi.Click -= handler;
                 this._btnGetWifi = value;
                 if ((this._btnGetWifi != null))
-                    this._btnGetWifi.Click += evr;
+                    this._btnGetWifi.Click += handler;
             }
         }
 

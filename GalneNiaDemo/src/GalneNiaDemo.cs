@@ -54,13 +54,13 @@ namespace GalneNiaDemo
 				// The handler is wired in the setter rather than in designer code, so Click
 				// follows whichever button instance is currently assigned. It is unhooked from the
 				// previous instance and then hooked to the new one.
-				System.EventHandler EventHandler = ButtonComPwd_Click;
+				System.EventHandler handler = ButtonComPwd_Click;
 				if (_ButtonComPwd != null)
 				{
 					// The handler must be removed before the field is overwritten. Otherwise the
 					// replaced button would keep raising ButtonComPwd_Click, and re-assigning the
 					// same button would call the handler twice per click.
-					_ButtonComPwd.Click -= EventHandler;
+					_ButtonComPwd.Click -= handler;
 				}
 
 				_ButtonComPwd = value;
@@ -68,7 +68,7 @@ namespace GalneNiaDemo
 				// handler until a new button is assigned.
 				if (_ButtonComPwd != null)
 				{
-					_ButtonComPwd.Click += EventHandler;
+					_ButtonComPwd.Click += handler;
 				}
 			}
 		}
@@ -123,16 +123,16 @@ namespace GalneNiaDemo
 			{
 				// This setter uses the same detach-then-attach order as the other button
 				// properties. Disconnecting runs only through the currently assigned button.
-				System.EventHandler EventHandler = ButtonDisconnect_Click;
+				System.EventHandler handler = ButtonDisconnect_Click;
 				if (_ButtonDisconnect != null)
 				{
-					_ButtonDisconnect.Click -= EventHandler;
+					_ButtonDisconnect.Click -= handler;
 				}
 
 				_ButtonDisconnect = value;
 				if (_ButtonDisconnect != null)
 				{
-					_ButtonDisconnect.Click += EventHandler;
+					_ButtonDisconnect.Click += handler;
 				}
 			}
 		}
@@ -148,16 +148,16 @@ namespace GalneNiaDemo
 			{
 				// Connecting is triggered only through this wiring. If the button is replaced
 				// without going through this property, ButtonConnect_Click stops firing.
-				System.EventHandler EventHandler = ButtonConnect_Click;
+				System.EventHandler handler = ButtonConnect_Click;
 				if (_ButtonConnect != null)
 				{
-					_ButtonConnect.Click -= EventHandler;
+					_ButtonConnect.Click -= handler;
 				}
 
 				_ButtonConnect = value;
 				if (_ButtonConnect != null)
 				{
-					_ButtonConnect.Click += EventHandler;
+					_ButtonConnect.Click += handler;
 				}
 			}
 		}
@@ -316,16 +316,16 @@ namespace GalneNiaDemo
 				// The menu item is a ToolStripMenuItem rather than a Button, but it follows the
 				// same rule. Click stays bound to the instance currently stored, and a replaced
 				// item is unhooked first.
-				System.EventHandler EventHandler = ClearToolStripMenuItem_Click;
+				System.EventHandler handler = ClearToolStripMenuItem_Click;
 				if (_ClearToolStripMenuItem != null)
 				{
-					_ClearToolStripMenuItem.Click -= EventHandler;
+					_ClearToolStripMenuItem.Click -= handler;
 				}
 
 				_ClearToolStripMenuItem = value;
 				if (_ClearToolStripMenuItem != null)
 				{
-					_ClearToolStripMenuItem.Click += EventHandler;
+					_ClearToolStripMenuItem.Click += handler;
 				}
 			}
 		}
@@ -367,16 +367,16 @@ namespace GalneNiaDemo
 			{
 				// Clearing the user fields depends on this wiring. Assigning null leaves the Clear
 				// button without a handler.
-				System.EventHandler EventHandler = ButtonClearUsers_Click;
+				System.EventHandler handler = ButtonClearUsers_Click;
 				if (_ButtonClearUsers != null)
 				{
-					_ButtonClearUsers.Click -= EventHandler;
+					_ButtonClearUsers.Click -= handler;
 				}
 
 				_ButtonClearUsers = value;
 				if (_ButtonClearUsers != null)
 				{
-					_ButtonClearUsers.Click += EventHandler;
+					_ButtonClearUsers.Click += handler;
 				}
 			}
 		}
@@ -422,16 +422,16 @@ namespace GalneNiaDemo
 			{
 				// Delete and Add are wired independently. Swapping one button leaves the other's
 				// subscription untouched.
-				System.EventHandler EventHandler = ButtonDeleteUser_Click;
+				System.EventHandler handler = ButtonDeleteUser_Click;
 				if (_ButtonDeleteUser != null)
 				{
-					_ButtonDeleteUser.Click -= EventHandler;
+					_ButtonDeleteUser.Click -= handler;
 				}
 
 				_ButtonDeleteUser = value;
 				if (_ButtonDeleteUser != null)
 				{
-					_ButtonDeleteUser.Click += EventHandler;
+					_ButtonDeleteUser.Click += handler;
 				}
 			}
 		}
@@ -445,16 +445,16 @@ namespace GalneNiaDemo
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			set
 			{
-				System.EventHandler EventHandler = ButtonAddUser_Click;
+				System.EventHandler handler = ButtonAddUser_Click;
 				if (_ButtonAddUser != null)
 				{
-					_ButtonAddUser.Click -= EventHandler;
+					_ButtonAddUser.Click -= handler;
 				}
 
 				_ButtonAddUser = value;
 				if (_ButtonAddUser != null)
 				{
-					_ButtonAddUser.Click += EventHandler;
+					_ButtonAddUser.Click += handler;
 				}
 			}
 		}
@@ -471,16 +471,16 @@ namespace GalneNiaDemo
 				// Reading details for a user runs only through this subscription. A duplicate
 				// assignment of the same button still yields a single handler, because of the
 				// removal above.
-				System.EventHandler EventHandler = ButtonGetUserDetails_Click;
+				System.EventHandler handler = ButtonGetUserDetails_Click;
 				if (_ButtonGetUserDetails != null)
 				{
-					_ButtonGetUserDetails.Click -= EventHandler;
+					_ButtonGetUserDetails.Click -= handler;
 				}
 
 				_ButtonGetUserDetails = value;
 				if (_ButtonGetUserDetails != null)
 				{
-					_ButtonGetUserDetails.Click += EventHandler;
+					_ButtonGetUserDetails.Click += handler;
 				}
 			}
 		}
@@ -523,18 +523,18 @@ namespace GalneNiaDemo
 				// Unlike the buttons, this property hooks TextChanged. The handler runs on every
 				// edit of the card number, including edits made by code, once the control is
 				// assigned.
-				System.EventHandler EventHandler = ur_TextBoxCard_TextChanged;
+				System.EventHandler handler = ur_TextBoxCard_TextChanged;
 				if (_ur_TextBoxCard != null)
 				{
 					// The handler is unsubscribed from the previous text box so that edits in a
 					// replaced box no longer reach ur_TextBoxCard_TextChanged.
-					_ur_TextBoxCard.TextChanged -= EventHandler;
+					_ur_TextBoxCard.TextChanged -= handler;
 				}
 
 				_ur_TextBoxCard = value;
 				if (_ur_TextBoxCard != null)
 				{
-					_ur_TextBoxCard.TextChanged += EventHandler;
+					_ur_TextBoxCard.TextChanged += handler;
 				}
 			}
 		}
@@ -727,16 +727,16 @@ namespace GalneNiaDemo
 			{
 				// The user-list click is bound like the others. Each assignment of a new button
 				// rebinds the handler, and null leaves the list without a trigger.
-				System.EventHandler EventHandler = ButtonGetUserList_Click;
+				System.EventHandler handler = ButtonGetUserList_Click;
 				if (_ButtonGetUserList != null)
 				{
-					_ButtonGetUserList.Click -= EventHandler;
+					_ButtonGetUserList.Click -= handler;
 				}
 
 				_ButtonGetUserList = value;
 				if (_ButtonGetUserList != null)
 				{
-					_ButtonGetUserList.Click += EventHandler;
+					_ButtonGetUserList.Click += handler;
 				}
 			}
 		}
@@ -765,16 +765,16 @@ namespace GalneNiaDemo
 			{
 				// Group time zones use their own handler, separate from the group add, update and
 				// delete actions below.
-				System.EventHandler EventHandler = ButtonGroupTimezones_Click;
+				System.EventHandler handler = ButtonGroupTimezones_Click;
 				if (_ButtonGroupTimezones != null)
 				{
-					_ButtonGroupTimezones.Click -= EventHandler;
+					_ButtonGroupTimezones.Click -= handler;
 				}
 
 				_ButtonGroupTimezones = value;
 				if (_ButtonGroupTimezones != null)
 				{
-					_ButtonGroupTimezones.Click += EventHandler;
+					_ButtonGroupTimezones.Click += handler;
 				}
 			}
 		}
@@ -829,16 +829,16 @@ namespace GalneNiaDemo
 			{
 				// Each group action button gets its own handler. Replacing the delete button has
 				// no effect on the update or add wiring.
-				System.EventHandler EventHandler = ButtonDeleteGroup_Click;
+				System.EventHandler handler = ButtonDeleteGroup_Click;
 				if (_ButtonDeleteGroup != null)
 				{
-					_ButtonDeleteGroup.Click -= EventHandler;
+					_ButtonDeleteGroup.Click -= handler;
 				}
 
 				_ButtonDeleteGroup = value;
 				if (_ButtonDeleteGroup != null)
 				{
-					_ButtonDeleteGroup.Click += EventHandler;
+					_ButtonDeleteGroup.Click += handler;
 				}
 			}
 		}
@@ -852,16 +852,16 @@ namespace GalneNiaDemo
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			set
 			{
-				System.EventHandler EventHandler = ButtonUpdateGroup_Click;
+				System.EventHandler handler = ButtonUpdateGroup_Click;
 				if (_ButtonUpdateGroup != null)
 				{
-					_ButtonUpdateGroup.Click -= EventHandler;
+					_ButtonUpdateGroup.Click -= handler;
 				}
 
 				_ButtonUpdateGroup = value;
 				if (_ButtonUpdateGroup != null)
 				{
-					_ButtonUpdateGroup.Click += EventHandler;
+					_ButtonUpdateGroup.Click += handler;
 				}
 			}
 		}
@@ -875,16 +875,16 @@ namespace GalneNiaDemo
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			set
 			{
-				System.EventHandler EventHandler = ButtonAddGroup_Click;
+				System.EventHandler handler = ButtonAddGroup_Click;
 				if (_ButtonAddGroup != null)
 				{
-					_ButtonAddGroup.Click -= EventHandler;
+					_ButtonAddGroup.Click -= handler;
 				}
 
 				_ButtonAddGroup = value;
 				if (_ButtonAddGroup != null)
 				{
-					_ButtonAddGroup.Click += EventHandler;
+					_ButtonAddGroup.Click += handler;
 				}
 			}
 		}
@@ -900,16 +900,16 @@ namespace GalneNiaDemo
 			{
 				// Fetching the group list depends on this subscription. The handler is attached
 				// only to a non-null button.
-				System.EventHandler EventHandler = ButtonGetGroups_Click;
+				System.EventHandler handler = ButtonGetGroups_Click;
 				if (_ButtonGetGroups != null)
 				{
-					_ButtonGetGroups.Click -= EventHandler;
+					_ButtonGetGroups.Click -= handler;
 				}
 
 				_ButtonGetGroups = value;
 				if (_ButtonGetGroups != null)
 				{
-					_ButtonGetGroups.Click += EventHandler;
+					_ButtonGetGroups.Click += handler;
 				}
 			}
 		}
@@ -1060,16 +1060,16 @@ namespace GalneNiaDemo
 				// The function add and delete buttons keep the same invariant as every button
 				// property: at most one subscription per assigned instance, and none on the
 				// instance it replaces.
-				System.EventHandler EventHandler = fun_ButtonAddFun_Click;
+				System.EventHandler handler = fun_ButtonAddFun_Click;
 				if (_fun_ButtonAddFun != null)
 				{
-					_fun_ButtonAddFun.Click -= EventHandler;
+					_fun_ButtonAddFun.Click -= handler;
 				}
 
 				_fun_ButtonAddFun = value;
 				if (_fun_ButtonAddFun != null)
 				{
-					_fun_ButtonAddFun.Click += EventHandler;
+					_fun_ButtonAddFun.Click += handler;
 				}
 			}
 		}
@@ -1085,16 +1085,16 @@ namespace GalneNiaDemo
 			{
 				// A reassigned delete button no longer calls fun_ButtonDelete_Click, because its
 				// subscription is removed before the field changes.
-				System.EventHandler EventHandler = fun_ButtonDelete_Click;
+				System.EventHandler handler = fun_ButtonDelete_Click;
 				if (_fun_ButtonDelete != null)
 				{
-					_fun_ButtonDelete.Click -= EventHandler;
+					_fun_ButtonDelete.Click -= handler;
 				}
 
 				_fun_ButtonDelete = value;
 				if (_fun_ButtonDelete != null)
 				{
-					_fun_ButtonDelete.Click += EventHandler;
+					_fun_ButtonDelete.Click += handler;
 				}
 			}
 		}
