@@ -1,4 +1,3 @@
-Imports System.Diagnostics.CodeAnalysis
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Text
